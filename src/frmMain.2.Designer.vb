@@ -1,0 +1,55 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pnlTitulo As Panel
+    Friend WithEvents lblTitulo As Label
+    Friend WithEvents pnlMenu As Panel
+    Friend WithEvents pnlAcciones As Panel
+    Friend WithEvents btnTramadoFondo As FontAwesome.Sharp.IconButton
+    Friend WithEvents pnlLogo As System.Windows.Forms.Panel
+    Friend WithEvents picLogoTelsarex As System.Windows.Forms.PictureBox
+    Friend WithEvents btnConfiguracion As Syncfusion.WinForms.Controls.SfButton
+    Friend WithEvents btnCom4GIOT As Syncfusion.WinForms.Controls.SfButton
+    Friend WithEvents btnRemotas As Syncfusion.WinForms.Controls.SfButton
+    Friend WithEvents pnlConfiguracion As System.Windows.Forms.Panel
+    Friend WithEvents pnlContenedorFormularios As System.Windows.Forms.Panel
+    Friend WithEvents mnuContextual As Syncfusion.Windows.Forms.Tools.ContextMenuStripEx
+    Friend WithEvents mnuOpcion1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents SfToolTip1 As Syncfusion.Windows.Forms.SfToolTip
+    Friend WithEvents cmbListaPuertos2 As System.Windows.Forms.ComboBox
+    Friend WithEvents SfScrollFrame1 As Syncfusion.WinForms.Controls.SfScrollFrame
+    Friend WithEvents comActivo As System.IO.Ports.SerialPort
+    Friend WithEvents ImageListFlags As ImageList
+    Friend WithEvents ImageListButtons As ImageList
+    Friend WithEvents lnkPuertos As LinkLabel
+    Friend WithEvents pnlFondoBotonesMain As Panel
+    Friend WithEvents btnAyuda As FontAwesome.Sharp.IconButton
+    Friend WithEvents btnEscribirBaliza As FontAwesome.Sharp.IconButton
+    Friend WithEvents btnMinimizar2 As FontAwesome.Sharp.IconButton
+    Friend WithEvents btnMaximizar2 As FontAwesome.Sharp.IconButton
+    Friend WithEvents btnMinimizar As FontAwesome.Sharp.IconButton
+    Friend WithEvents btnCerrar2 As FontAwesome.Sharp.IconButton
+    Friend WithEvents btnCerrar As FontAwesome.Sharp.IconButton
+    Friend WithEvents btnMaximizar As FontAwesome.Sharp.IconButton
+    Friend WithEvents picLogoTELSAREXInv As PictureBox
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents btnLeerBaliza As FontAwesome.Sharp.IconButton
+    Friend WithEvents cmbIdiomas As Syncfusion.WinForms.ListView.SfComboBox
+    Friend WithEvents cmbPuertos As Syncfusion.WinForms.ListView.SfComboBox
+    Friend WithEvents pnlPuerto As Panel
+    Friend WithEvents lnkVersionSw As LinkLabel
+    Friend WithEvents lblMovimiento As Label
+    Friend WithEvents progBarMain As Syncfusion.Windows.Forms.Tools.ProgressBarAdv
+    Friend WithEvents pnlLogoApp2 As PictureBox
+    Friend WithEvents btnEscribirFichero As FontAwesome.Sharp.IconButton
+    Friend WithEvents btnLeerFichero As FontAwesome.Sharp.IconButton
+    Friend WithEvents lblInfoModoTest As Label
+    Friend WithEvents txtDireccionPasarelaGRPS As MaskedTextBox
+    Friend WithEvents nudServerPort As NumericUpDown
+    Friend WithEvents lblIPpublica As Label
+    Friend WithEvents Label10 As Label
+End Class
