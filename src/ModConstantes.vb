@@ -78,6 +78,14 @@ Module ModConstantes
     Public Const CTE_TIPO_COM_IP As Integer = 3
     Public Const CTE_TIPO_COM_RADIO As Integer = 4
     Public Const CTE_TIPO_COM_MQTT As Integer = 5
+    Public Enum enumTipoComunicacion
+        CONEXION_SERIE = CTE_TIPO_COM_COM
+        CONEXION_BLUETOOTH = CTE_TIPO_COM_BT
+        CONEXION_GPRS = CTE_TIPO_COM_GPRS
+        CONEXION_IP = CTE_TIPO_COM_IP
+        CONEXION_RADIO = CTE_TIPO_COM_RADIO
+        CONEXION_MQTT = CTE_TIPO_COM_MQTT
+    End Enum
 #End Region
 
 #Region "IOT"
@@ -92,6 +100,23 @@ Module ModConstantes
 #End Region
 
 #Region "MODO USUARIO"
+    ''' <summary>
+    ''' Models of the other programs that the port probe can hand over to (10, the coordinator,
+    ''' is none of them).
+    ''' </summary>
+    Public Enum TipoBaliza
+        MF07 = 7
+        B360BIKE = 360
+        SMARTCOM360 = 361
+    End Enum
+    Public Enum eTipoBaliza
+        TC25_Laird = 25
+        MF20 = 20
+        GPRS = 2
+    End Enum
+    Public Enum BluetoothStatus
+        DesconectarTodo = 3
+    End Enum
     Public Enum MODO_USUARIO
         BASICO = 0
         TELSAREX = 1

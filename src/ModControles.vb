@@ -1844,12 +1844,12 @@ _Err:
     End Function
 
     ''' <summary>
-    ''' Only BASICA_GPS and NOTA_PRO produce frames. Any other subcommand gives an empty list.
+    ''' Only CONFIGURACION_BASICA and NOTA_PRO produce frames. Any other subcommand gives an empty list.
     ''' </summary>
     Public Function MontarGrupoTramas_EscrituraDispositivo(ByVal SubComando As SUBCOMANDO_ESCRITURA, Optional RutaFichero As String = "") As List(Of Byte())
         Try
             Dim mvarListaTramasOUT As New List(Of Byte())
-            If SubComando = SUBCOMANDO_ESCRITURA.BASICA_GPS Then
+            If SubComando = SUBCOMANDO_ESCRITURA.CONFIGURACION_BASICA Then
                 mvarListaTramasOUT = MontarTramaEscrituraDispositivo_BASICA()
 
             ElseIf SubComando = SUBCOMANDO_ESCRITURA.NOTA_PRO Then

@@ -126,6 +126,27 @@ Partial Public Class frmConfiguracion
         InitializeComponent()
     End Sub
 
+    ''' <summary>
+    ''' Binds the time zone combo to the zone list. The entries are in the "(UTC -03:30)" form that
+    ''' Rellenar_Controles_CONFIGURACION builds from the 179 bytes and that
+    ''' MontarTramaEscrituraDispositivo_BASICA slices apart again. No zone is selected until one is
+    ''' read, loaded or chosen.
+    ''' </summary>
+    Public Sub Inicializar_Formulario()
+        Try
+            '--- Zonas horarias
+            ListaZonasHorarias()
+            cmbGpsZonasHorarias.DataSource = mvarZonasHorarias
+            cmbGpsZonasHorarias.SelectedIndex = -1
+
+            '--- Detectar cambios de contenido (tras rellenar, para no marcar los valores iniciales)
+            DetectarCambioDeContenido(Me)
+
+        Catch ex As Exception
+            Console.WriteLine("frmConfiguracion.Inicializar_Formulario: " & ex.Message)
+        End Try
+    End Sub
+
     'Form reemplaza a Dispose para limpiar la lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

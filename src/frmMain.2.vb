@@ -107,14 +107,15 @@ Partial Public Class frmMain
 
             mvarEscalaDPI = GetEscala()
 
-            'tipo de usuario (normal o experto). Leer de fichero de settings
-            mvarModoUsuario = MySettings.TipoUsuario
             ' Fixed to 10 here. The check below accepts only 10, and any other value ends the
             ' application.
             mvarTipoBaliza = 10
 
             ' fichero de configuracion
             Establecer_Fichero_Configuracion()
+
+            'tipo de usuario (normal o experto). Leer de fichero de settings
+            mvarModoUsuario = MySettings.TipoUsuario
 
             InitializeComponent()
 
@@ -231,7 +232,7 @@ Partial Public Class frmMain
             CargarListaControlesGeneral()
 
             'si el modo usuario es normal ocultamos el boton de mostrar consola
-            If mvarModoUsuario = MODO_USUARIO.USUARIO_TECNICO Then
+            If mvarModoUsuario = MODO_USUARIO.BASICO Then
                 btnConsola.Visible = False
             Else
                 btnConsola.Visible = True

@@ -11,6 +11,7 @@ Partial Class frmMain
         Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
         Me.pnlTitulo = New System.Windows.Forms.Panel()
+        Me.warningIP = New System.Windows.Forms.Label()
         Me.pnlLogoApp = New System.Windows.Forms.PictureBox()
         Me.pnlB360 = New System.Windows.Forms.Panel()
         Me.Panel1 = New System.Windows.Forms.Panel()
@@ -2287,6 +2288,7 @@ Partial Class frmMain
         Me.pnlIP.Controls.Add(Me.Label17)
         Me.pnlIP.Controls.Add(Me.txtConIpIP)
         Me.pnlIP.Controls.Add(Me.nudConIpPuerto)
+        Me.pnlIP.Controls.Add(Me.warningIP)
         Me.pnlIP.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(108, Byte), Integer))
         Me.pnlIP.Location = New System.Drawing.Point(30, 363)
         Me.pnlIP.Name = "pnlIP"
@@ -2305,6 +2307,15 @@ Partial Class frmMain
         Me.lblIpEstadoConexion.TabIndex = 199
         Me.lblIpEstadoConexion.Text = "Conexión : Cerrado"
         Me.lblIpEstadoConexion.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'warningIP
+        '
+        Me.warningIP.AutoSize = True
+        Me.warningIP.Font = New System.Drawing.Font("Roboto", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.warningIP.Location = New System.Drawing.Point(3, 100)
+        Me.warningIP.Name = "warningIP"
+        Me.warningIP.Size = New System.Drawing.Size(0, 13)
+        Me.warningIP.Visible = False
         '
         'btnConIpConectar
         '

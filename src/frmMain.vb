@@ -75,4 +75,8 @@ Partial Public Class frmMain
     Friend WithEvents IconButton1 As IconButton
     Friend WithEvents chkMainBluetooth As CheckBox
     Friend WithEvents IconButton4 As IconButton
+    Friend WithEvents warningIP As Label
+    Private components As System.ComponentModel.IContainer
+    Private currentBtn As Syncfusion.WinForms.Controls.SfButton
+    Public ClienteMQTT As uPLibrary.Networking.M2Mqtt.MqttClient
 End Class

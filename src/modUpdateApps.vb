@@ -134,6 +134,8 @@ Module modUpdateApps
                 Return "VERSION_ACTUALIZADA_OK"
             End If
 
+            frmDownload.URL_DESCARGA = Left(URI, InStrRev(URI, "/")) & retval
+
             If EsRevisionAutomaticaIn = True Then
                 'devolver texto de la descarga partes(1)
                 Return retval
