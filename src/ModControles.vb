@@ -1238,7 +1238,9 @@ _Err:
                             estadoIntermedioVALOR_CONTROL = ctrlActual.Text
 
 
-                        ElseIf TypeOf (ctrlActual) Is ComboBox Then
+                        ' SfComboBox is excluded here so that it takes its own branch below, which
+                        ' checks the index against the list.
+                        ElseIf TypeOf (ctrlActual) Is ComboBox And Not TypeOf ctrlActual Is SfComboBox Then
                             Dim ctrlCOMBO = DirectCast(frmMain.Controls.Find(ctrlActual.Name, True)(0), ComboBox)
                             estadoIntermedio = ctrlCOMBO.Text
                             Try
