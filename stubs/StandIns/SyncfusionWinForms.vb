@@ -352,6 +352,29 @@ Namespace Syncfusion.WinForms.ListView
             End Set
         End Property
 
+        Private mvarAsignandoDatos As Boolean
+
+        ''' <summary>
+        ''' Assigning the list selects its first item without raising SelectedIndexChanged.
+        ''' </summary>
+        Public Shadows Property DataSource As Object
+            Get
+                Return MyBase.DataSource
+            End Get
+            Set(value As Object)
+                mvarAsignandoDatos = True
+                Try
+                    MyBase.DataSource = value
+                Finally
+                    mvarAsignandoDatos = False
+                End Try
+            End Set
+        End Property
+
+        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
+            If Not mvarAsignandoDatos Then MyBase.OnSelectedIndexChanged(e)
+        End Sub
+
         Protected Overrides Sub OnDropDown(e As EventArgs)
             RaiseEvent DropDownOpening(Me, New Syncfusion.WinForms.ListView.Events.DropDownOpeningEventArgs)
             MyBase.OnDropDown(e)
