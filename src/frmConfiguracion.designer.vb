@@ -747,7 +747,7 @@ Partial Class frmConfiguracion
         Me.Label5.Font = New System.Drawing.Font("Roboto", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label5.Location = New System.Drawing.Point(23, 7)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(222, 14)
+        Me.Label5.Size = New System.Drawing.Size(222, 16)
         Me.Label5.TabIndex = 75
         Me.Label5.Text = "Mes inicio de verano"
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -758,7 +758,7 @@ Partial Class frmConfiguracion
         Me.Label6.Font = New System.Drawing.Font("Roboto", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label6.Location = New System.Drawing.Point(38, 37)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(207, 14)
+        Me.Label6.Size = New System.Drawing.Size(207, 16)
         Me.Label6.TabIndex = 76
         Me.Label6.Text = "Mes fin de verano"
         Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -781,7 +781,7 @@ Partial Class frmConfiguracion
         Me.Label10.Font = New System.Drawing.Font("Roboto", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label10.Location = New System.Drawing.Point(18, 45)
         Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(181, 14)
+        Me.Label10.Size = New System.Drawing.Size(181, 16)
         Me.Label10.TabIndex = 106
         Me.Label10.Text = "Zona horaria UTC"
         Me.Label10.TextAlign = System.Drawing.ContentAlignment.MiddleRight
