@@ -1238,9 +1238,7 @@ _Err:
                             estadoIntermedioVALOR_CONTROL = ctrlActual.Text
 
 
-                        ' SfComboBox is excluded here so that it takes its own branch below, which
-                        ' checks the index against the list.
-                        ElseIf TypeOf (ctrlActual) Is ComboBox And Not TypeOf ctrlActual Is SfComboBox Then
+                        ElseIf TypeOf (ctrlActual) Is ComboBox Then
                             Dim ctrlCOMBO = DirectCast(frmMain.Controls.Find(ctrlActual.Name, True)(0), ComboBox)
                             estadoIntermedio = ctrlCOMBO.Text
                             Try

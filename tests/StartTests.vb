@@ -81,7 +81,7 @@ Public Class StartTests
     <Fact>
     Public Sub ChoosingALanguageLoadsItSavesItAndSaysSo()
         ConSegundoIdioma(Sub(fichero)
-                             Assert.Contains("TST", Ui.Run(Function() Ui.Main.cmbIdiomas.Items.Cast(Of String)().ToList()))
+                             Assert.Contains("TST", Ui.Run(Function() CType(Ui.Main.cmbIdiomas.DataSource, List(Of String))))
                              Dim mensajes = Ui.MensajesDe(Sub() Ui.Main.cmbIdiomas.SelectedItem = "TST")
                              Assert.Equal({"TST 561"}, mensajes)
                              Assert.Equal("TST 561", Ui.Texto(561))
@@ -141,7 +141,7 @@ Public Class StartTests
         Dim f = Ui.Form()
         Dim nombre = Ui.Run(Function() f.comActivo.PortName)
         Ui.Run(Sub()
-                   f.comActivo.PortName = IO.Ports.SerialPort.GetPortNames().First()
+                   f.comActivo.PortName = IO.Ports.SerialPort.GetPortNames().OrderBy(Function(p) p).First()
                    f.comActivo.Open()
                End Sub)
         Ui.Respuesta = MsgBoxResult.No

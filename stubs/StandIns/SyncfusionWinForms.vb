@@ -305,36 +305,56 @@ Namespace Syncfusion.WinForms.ListView
     ''' the item with that text (empty text clears the selection; text of no item changes
     ''' nothing). DropDownOpening is raised just before the list drops down.
     ''' </summary>
+    ''' <summary>
+    ''' A drop-down list. Like the real control it is not a ComboBox: it holds one, so the program's
+    ''' TypeOf checks tell the two apart.
+    ''' </summary>
     Public Class SfComboBox
-        Inherits System.Windows.Forms.ComboBox
+        Inherits System.Windows.Forms.Control
         Implements ISupportInitialize
 
+        Private WithEvents lista As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Dock = DockStyle.Fill}
+        Private mvarAsignandoDatos As Boolean
+
+        Public Event SelectedIndexChanged As EventHandler
         Public Event DropDownOpening As EventHandler(Of Syncfusion.WinForms.ListView.Events.DropDownOpeningEventArgs)
 
         Public Sub New()
-            MyBase.DropDownStyle = ComboBoxStyle.DropDownList
-            Style = New Syncfusion.WinForms.ListView.Styles.ComboBoxStyleInfo(Me)
+            Controls.Add(lista)
+            Height = lista.PreferredHeight
+            Style = New Syncfusion.WinForms.ListView.Styles.ComboBoxStyleInfo(lista)
         End Sub
 
-        Public Shadows Property DropDownStyle As Syncfusion.WinForms.ListView.Enums.DropDownStyle
-
+        Public Property DropDownStyle As Syncfusion.WinForms.ListView.Enums.DropDownStyle
         Public ReadOnly Property Style As Syncfusion.WinForms.ListView.Styles.ComboBoxStyleInfo
         Public ReadOnly Property DropDownListView As New SfListView
         Public Property Watermark As String = ""
         Public Property AllowNull As Boolean
         Public Property AllowDropDownResize As Boolean = True
 
-        Public Overrides Property Text As String
+        Public Property MaxDropDownItems As Integer
             Get
-                Return MyBase.Text
+                Return lista.MaxDropDownItems
             End Get
-            Set(value As String)
-                If String.IsNullOrEmpty(value) Then
-                    SelectedIndex = -1
-                    Return
-                End If
-                Dim indice As Integer = FindStringExact(value)
-                If indice >= 0 Then SelectedIndex = indice
+            Set(value As Integer)
+                lista.MaxDropDownItems = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Assigning the list selects its first item without raising SelectedIndexChanged.
+        ''' </summary>
+        Public Property DataSource As Object
+            Get
+                Return lista.DataSource
+            End Get
+            Set(value As Object)
+                mvarAsignandoDatos = True
+                Try
+                    lista.DataSource = value
+                Finally
+                    mvarAsignandoDatos = False
+                End Try
             End Set
         End Property
 
@@ -342,42 +362,55 @@ Namespace Syncfusion.WinForms.ListView
         ''' -1 clears the selection. A bound ComboBox may move back to the first item on the first
         ''' -1, so it is set again when that happens.
         ''' </summary>
-        Public Overrides Property SelectedIndex As Integer
+        Public Property SelectedIndex As Integer
             Get
-                Return MyBase.SelectedIndex
+                Return lista.SelectedIndex
             End Get
             Set(value As Integer)
-                MyBase.SelectedIndex = value
-                If value = -1 AndAlso MyBase.SelectedIndex <> -1 Then MyBase.SelectedIndex = -1
+                lista.SelectedIndex = value
+                If value = -1 AndAlso lista.SelectedIndex <> -1 Then lista.SelectedIndex = -1
             End Set
         End Property
 
-        Private mvarAsignandoDatos As Boolean
-
-        ''' <summary>
-        ''' Assigning the list selects its first item without raising SelectedIndexChanged.
-        ''' </summary>
-        Public Shadows Property DataSource As Object
+        Public Property SelectedItem As Object
             Get
-                Return MyBase.DataSource
+                Return lista.SelectedItem
             End Get
             Set(value As Object)
-                mvarAsignandoDatos = True
-                Try
-                    MyBase.DataSource = value
-                Finally
-                    mvarAsignandoDatos = False
-                End Try
+                lista.SelectedItem = value
             End Set
         End Property
 
-        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
-            If Not mvarAsignandoDatos Then MyBase.OnSelectedIndexChanged(e)
+        ''' <summary>
+        ''' The selected item's text; setting it selects the item with that text, and an empty text
+        ''' clears the selection.
+        ''' </summary>
+        Public Overrides Property Text As String
+            Get
+                Return lista.Text
+            End Get
+            Set(value As String)
+                If String.IsNullOrEmpty(value) Then
+                    SelectedIndex = -1
+                    Return
+                End If
+                Dim indice As Integer = lista.FindStringExact(value)
+                If indice >= 0 Then SelectedIndex = indice
+            End Set
+        End Property
+
+        Protected Overrides Sub OnFontChanged(e As EventArgs)
+            MyBase.OnFontChanged(e)
+            lista.Font = Font
+            Height = lista.PreferredHeight
         End Sub
 
-        Protected Overrides Sub OnDropDown(e As EventArgs)
+        Private Sub lista_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lista.SelectedIndexChanged
+            If Not mvarAsignandoDatos Then RaiseEvent SelectedIndexChanged(Me, e)
+        End Sub
+
+        Private Sub lista_DropDown(sender As Object, e As EventArgs) Handles lista.DropDown
             RaiseEvent DropDownOpening(Me, New Syncfusion.WinForms.ListView.Events.DropDownOpeningEventArgs)
-            MyBase.OnDropDown(e)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
