@@ -8,4 +8,12 @@ Public Class frmAcercaDe
         Close()
     End Sub
 
+    ''' <summary>
+    ''' Adds the program's version to its caption each time the box opens, as ModToolTip sets the
+    ''' bare caption again when the language changes.
+    ''' </summary>
+    Private Sub frmAcercaDe_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        If Visible Then lblVersionSw.Text = mvarCadenaTraduccion(3) & " " & CTE_VERSION
+    End Sub
+
 End Class

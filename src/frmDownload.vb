@@ -1,8 +1,9 @@
 Public Class frmDownload
 
     ''' <summary>
-    ''' Set by BuscarActualizaciones before the form is shown: the newer version found in the
-    ''' changelog, and the address of its file (the changelog's folder plus the file it names).
+    ''' Set before the form is shown: the newer version found in the changelog (by
+    ''' BuscarActualizaciones), and the address of its file (by Comprobar_Actualizaciones: the
+    ''' changelog's folder plus the file name that BuscarActualizaciones returns).
     ''' </summary>
     Public VERSION_NUEVA As String = ""
     Public URL_DESCARGA As String = ""

@@ -360,6 +360,7 @@ Partial Public Class frmMain : Inherits Form
                 ' version.
                 If cResultado <> "VERSION_ACTUALIZADA_OK" AndAlso cResultado <> "ERROR_CHANGELOG" Then
                     '--- Mostrar el formulario de descarga
+                    frmDownload.URL_DESCARGA = "https://updates.example/COORD/ESTABLE/" & cResultado
                     frmDownload.ShowDialog()
                 End If
             End If

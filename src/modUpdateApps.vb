@@ -134,13 +134,6 @@ Module modUpdateApps
                 Return "VERSION_ACTUALIZADA_OK"
             End If
 
-            frmDownload.URL_DESCARGA = Left(URI, InStrRev(URI, "/")) & retval
-
-            If EsRevisionAutomaticaIn = True Then
-                'devolver texto de la descarga partes(1)
-                Return retval
-            End If
-
             ' en la siguiente vuelta de ixversion puse la parte anterior y no iria errores en las formatos
 
             For ixversion = 0 To versiones.Length - 1
@@ -185,6 +178,11 @@ Module modUpdateApps
             Next
 
 
+            If EsRevisionAutomaticaIn = True Then
+                'devolver texto de la descarga partes(1)
+                Return retval
+            End If
+
             MsgBoxOni(mvarCadenaTraduccion(585) & ": " & Version_Buscada & vbNewLine, MsgBoxStyle.Information)
 
             Return retval
@@ -219,7 +217,8 @@ Module modUpdateApps
         Try
             Dim myUri As New Uri(URI)
             ' Download the Web resource and save it into the current filesystem folder.
-            My.Computer.Network.DownloadFile(myUri, destino, System.Net.CredentialCache.DefaultCredentials, True, 100000, overwrite)
+            ' Without the runtime's progress dialog (showUI False): under Mono it throws before downloading.
+            My.Computer.Network.DownloadFile(myUri, destino, System.Net.CredentialCache.DefaultCredentials, False, 100000, overwrite)
             Return True
         Catch ex As Exception
             MsgBoxOni("Error: " & ex.Message, MsgBoxStyle.Critical)
