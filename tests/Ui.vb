@@ -22,6 +22,10 @@ Public Module Ui
                                       Dim cierre As New System.Windows.Forms.Timer With {.Interval = 150}
                                       AddHandler cierre.Tick, AddressOf CerrarMensajes
                                       cierre.Start()
+                                      ' Settings from their defaults, but without the update check at start: its
+                                      ' address is a fixed public host (UpdateTests serve their own changelog).
+                                      IO.File.WriteAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "smartcom.config.exe"),
+                                                           "<configuration><appSettings><add key=""ActualizacionAuto"" value=""False"" /></appSettings></configuration>")
                                       Main = elnevo.My.MyProject.Forms.frmMain
                                       Main.Show()
                                       listo.Set()
@@ -57,6 +61,7 @@ Public Module Ui
     ''' <summary>The message boxes shown while the action ran.</summary>
     Public Function MensajesDe(accion As Action) As List(Of String)
         Dim desde As Integer
+        Form() ' the boxes of the program's start belong to no test
         SyncLock Mensajes
             desde = Mensajes.Count
         End SyncLock
