@@ -6,7 +6,7 @@ Imports System.Runtime.InteropServices
 Partial Public Class frmConfiguracion
     Inherits System.Windows.Forms.Form
 
-    Private Sub Controles_SinDecimales_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Controles_SinDecimales_KeyPress(sender As Object, e As KeyPressEventArgs) Handles nudGpsHorarioVeranoMesIni.KeyPress, nudGpsHorarioVeranoMesFin.KeyPress, nudProTimeoutEfemerides.KeyPress, nudProMinutosSleepGps.KeyPress, nudProMinutosWakeUpGps.KeyPress, nudProMinSatelitesSincroGps.KeyPress, nudProAlPanelSolar.KeyPress, nudFotoOffsetSeguridad.KeyPress, nudGsmNumEstacion.KeyPress, txtComBluetoothPass.KeyPress
         Try
             If IsNothing(fConfiguracion) Then Exit Sub
 
@@ -18,7 +18,7 @@ Partial Public Class frmConfiguracion
         End Try
     End Sub
 
-    Private Sub Controles_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Controles_KeyPress(sender As Object, e As KeyPressEventArgs) Handles nudProCalidadMinGps.KeyPress, nudProAlarmaBateriaOFF.KeyPress, nudProAlarmaBateriaON.KeyPress, nudProPanelSolarActivado.KeyPress, nudProPanelSolarDesactivado.KeyPress
         Try
             If IsNothing(fConfiguracion) Then Exit Sub
 
@@ -29,7 +29,7 @@ Partial Public Class frmConfiguracion
     End Sub
 
 
-    Private Sub BtnConfGrabarNota_Click(sender As Object, e As EventArgs)
+    Private Sub BtnConfGrabarNota_Click(sender As Object, e As EventArgs) Handles btnConfGrabarNota.Click
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -57,7 +57,7 @@ Partial Public Class frmConfiguracion
         End Try
     End Sub
 
-    Private Sub BtnConfNotaInfo_Click(sender As Object, e As EventArgs)
+    Private Sub BtnConfNotaInfo_Click(sender As Object, e As EventArgs) Handles btnConfNotaInfo.Click
         Try
             ' The note is requested from the beacon only when one is known to exist.
             If mvarExisteNota Then
@@ -70,7 +70,7 @@ Partial Public Class frmConfiguracion
         End Try
     End Sub
 
-    Private Sub BtnShowConsola_Click(sender As Object, e As EventArgs)
+    Private Sub BtnShowConsola_Click(sender As Object, e As EventArgs) Handles btnShowConsola.Click
         Try
 
             ' Only one console window is allowed. If it is already open, nothing happens and it is
@@ -87,7 +87,7 @@ Partial Public Class frmConfiguracion
         End Try
     End Sub
 
-    Private Sub BtnCerrar2_Click(sender As Object, e As EventArgs)
+    Private Sub BtnCerrar2_Click(sender As Object, e As EventArgs) Handles btnCerrar2.Click
         pnlConfNotaInterna.Visible = False
     End Sub
 
@@ -111,11 +111,11 @@ Partial Public Class frmConfiguracion
         End Try
     End Sub
 
-    Private Sub BtnConfLeerNota_Click_1(sender As Object, e As EventArgs)
+    Private Sub BtnConfLeerNota_Click_1(sender As Object, e As EventArgs) Handles btnConfLeerNota.Click
         frmMain.SolicitarConfiguracion_Baliza(9, 2000, 2)
     End Sub
 
-    Private Sub txtGsmPass_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtGsmPass_TextChanged(sender As Object, e As EventArgs) Handles txtGsmPass.TextChanged
         Try
             ImpedirCaracteresRaros(txtGsmPass)
             mvarFormularioModificado = True
