@@ -346,7 +346,8 @@ Module ModControles
                 posicion += 1
                 fConfiguracion.nudGpsHorarioVeranoMesFin.Value = Verificar_Limites_Control(datos(posicion), fConfiguracion.nudGpsHorarioVeranoMesFin) '4
 
-            Case 233
+            Case If(datos.Length < LONGITUD_MAX_NOTA, 233, -1)
+                ' Only the five-byte check of the full read: the whole note goes to the second Case 233.
                 ' Five 255 bytes at the start are the "no note" marker written by
                 ' MontarTramaEscrituraDispositivo_NOTA. Any other content counts as a note. Either
                 ' way the note is flagged as read.
@@ -372,7 +373,7 @@ Module ModControles
 
 
             Case 233
-                If datos(0) = 255 And datos(1) = 255 And datos(2) = 255 And datos(1) = 255 And datos(2) = 255 Then
+                If datos(0) = 255 And datos(1) = 255 And datos(2) = 255 And datos(3) = 255 And datos(4) = 255 Then
                     fConfiguracion.mvarExisteNota = False
                     fConfiguracion.txtConfNota.Text = ""
                 Else
