@@ -67,4 +67,27 @@ Partial Public Class frmIOT
         End Try
     End Sub
 
+    Private Sub Controles_SinDecimales_KeyPress(sender As Object, e As KeyPressEventArgs) Handles nudGsmCantidadSmsDia.KeyPress, nudGsmExt1_Temp.KeyPress, nudGsmExt2_Temp.KeyPress, nudGsmExt3_Temp.KeyPress, nudGsmOFF.KeyPress, nudGsmON.KeyPress, nudGsmServ_Puerto.KeyPress, txtGsmPIN.KeyPress, txtGsmPUK.KeyPress
+        Try
+            If IsNothing(fIOT) Then Exit Sub
+
+            ' Integer-only boxes reject both decimal separators outright.
+            If e.KeyChar = mvarSimboloDecimalMalo Or e.KeyChar = mvarSimboloDecimalBueno Then
+                e.Handled = True
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub txtGsmServ_Direccion_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtGsmServ_Direccion.KeyPress
+        Try
+            If IsNothing(fIOT) Then Exit Sub
+
+            ' The address takes "." whatever the machine's separator: a "," becomes "." as the IP
+            ' link reads its own address (btnConIpConectar_Click).
+            If e.KeyChar = "," Then e.KeyChar = "."c
+        Catch ex As Exception
+        End Try
+    End Sub
+
 End Class
