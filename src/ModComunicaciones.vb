@@ -82,8 +82,11 @@ Module ModComunicaciones
             For Each s In My.Computer.Ports.SerialPortNames
                 mPuertos.Add(s)
             Next
-            ' Ports are sorted before "MQTT" is appended, so MQTT is always the last entry.
+            ' Ports are sorted before "GPRS", "IP" and "MQTT" are appended, so MQTT is always the
+            ' last entry.
             mPuertos.Sort()
+            mPuertos.Add("GPRS")
+            mPuertos.Add("IP")
             mPuertos.Add("MQTT")
             With combcoms
                 .DropDownListView.ItemHeight = 23

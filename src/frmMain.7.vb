@@ -118,7 +118,7 @@ Partial Public Class frmMain
                 mvarConectadoxIP = True
                 pboxConIpEstadoConexion.BackgroundImage = My.Resources.Verde
                 nudConIpPuerto.Enabled = False
-                lblIpEstadoConexion.Text = mvarCadenaTraduccion(703) & ": " & mvarCadenaTraduccion(779)
+                lblIpEstadoConexion.Text = mvarCadenaTraduccion(703) & ": " & mvarCadenaTraduccion(699)
                 btnConIpConectar.Text = mvarCadenaTraduccion(708)
                 btnConIpConectar.Enabled = True
                 pboxConIpEstadoConexion.BackgroundImage = My.Resources.Verde
