@@ -376,7 +376,7 @@ Partial Public Class frmMain
 
             ' Requests the full configuration (subcommand 0) with 2000 ms waits and 2 retries. The
             ' bar and the success message only follow a successful read.
-            If SolicitarConfiguracion_Baliza(0, 2000, 2) = True Then
+            If SolicitarConfiguracion_Baliza(SUBCOMANDO_LECTURA.ESTADO_PARTE_1, 2000, 2) = True Then
                 'BUG 8137
                 Mi_Sleep(1000)
 
