@@ -374,9 +374,9 @@ Partial Public Class frmMain
             ' and in the catch.
             mvarPermitirCambioDeColorControles = False
 
-            ' Requests the full configuration (subcommand 0) with 2000 ms waits and 2 retries. The
+            ' Requests the full read group (ESTADO_PARTE_1) with 2000 ms waits and 2 retries. The
             ' bar and the success message only follow a successful read.
-            If SolicitarConfiguracion_Baliza(0, 2000, 2) = True Then
+            If SolicitarConfiguracion_Baliza(SUBCOMANDO_LECTURA.ESTADO_PARTE_1, 2000, 2) = True Then
                 'BUG 8137
                 Mi_Sleep(1000)
 
