@@ -55,7 +55,7 @@ Module ModBluetooth
                     mvarEstableciendoConexionBT = True
 
                     If ModoDirecto Then
-                        If mvarNombreBalizaBluetooth <> "" And mvarMacBalizaBluetooth <> "" Then
+                        If MySettings.NombreBalizaBT <> "" And MySettings.MacBalizaBT <> "" Then
                             ' Makes up to two connect tries with the stored name and MAC. The
                             ' second is skipped once the first sets mvarConectadoxBT. Each try
                             ' reopens and closes the port itself.
@@ -93,8 +93,8 @@ Module ModBluetooth
                     Dim MACEscritura As String
 
                     If ModoDirecto Then
-                        NombreBalizaBT = mvarNombreBalizaBluetooth
-                        MacBalizaBT = mvarMacBalizaBluetooth
+                        NombreBalizaBT = MySettings.NombreBalizaBT
+                        MacBalizaBT = MySettings.MacBalizaBT
                     Else
                         FilaLee = .dgvDispBT.CurrentRow.Index
                         If FilaLee = -1 Then
