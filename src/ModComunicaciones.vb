@@ -84,6 +84,7 @@ Module ModComunicaciones
             Next
             ' Ports are sorted before "MQTT" is appended, so MQTT is always the last entry.
             mPuertos.Sort()
+            mPuertos.Add("IP")
             mPuertos.Add("MQTT")
             With combcoms
                 .DropDownListView.ItemHeight = 23
