@@ -50,6 +50,8 @@ Public Class SerialTests
                    End Sub)
             If Not socat.HasExited Then socat.Kill()
             socat.WaitForExit(5000)
+            IO.File.Delete(PUERTO)
+            IO.File.Delete(OTRO_EXTREMO)
         End Sub
     End Class
 
