@@ -12,14 +12,13 @@ Public Class SerialTests
     Private Const PUERTO As String = "/dev/ttySCOM8a"
     Private Const OTRO_EXTREMO As String = "/tmp/ttyS_i8b"
 
-    ''' <summary>The pty pair, with the port chosen in the program, and the program's DataReceived
-    ''' handler raised whenever bytes wait, from a timer of the UI thread (Mono's WinForms hangs at
-    ''' times on the handler's DoEvents from a worker thread). Dispose closes the program's port.</summary>
+    ''' <summary>The pty pair, with the port chosen in the program, and the port's DataReceived
+    ''' raised whenever bytes wait by the stand-in that the launcher stubs/MonoSerial attaches too.
+    ''' Dispose closes the program's port.</summary>
     Private Class EnlaceSerie
         Implements IDisposable
         Private ReadOnly socat As Process
-        Private ReadOnly reloj As Timer
-        Private dentro As Boolean
+        Private ReadOnly reloj As SerialDataReceived
 
         Public Sub New()
             socat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & PUERTO & " pty,raw,echo=0,link=" & OTRO_EXTREMO) With {.UseShellExecute = False})
@@ -27,19 +26,10 @@ Public Class SerialTests
             Do Until IO.File.Exists(PUERTO) AndAlso IO.File.Exists(OTRO_EXTREMO) OrElse Date.Now > limite
                 Threading.Thread.Sleep(50)
             Loop
-            Dim manejador = GetType(frmMain).GetMethod("comActivo_DataReceived", BindingFlags.NonPublic Or BindingFlags.Instance)
             reloj = Ui.Run(Function()
                                ModComunicaciones.RellenarComboComs_V2(Ui.Main.cmbPuertos)
                                Ui.Main.cmbPuertos.SelectedItem = PUERTO
-                               Dim t As New Timer With {.Interval = 20}
-                               AddHandler t.Tick, Sub()
-                                                      If dentro OrElse Not Ui.Main.comActivo.IsOpen OrElse Ui.Main.comActivo.BytesToRead = 0 Then Return
-                                                      dentro = True
-                                                      manejador.Invoke(Ui.Main, {Ui.Main.comActivo, Nothing})
-                                                      dentro = False
-                                                  End Sub
-                               t.Start()
-                               Return t
+                               Return New SerialDataReceived(Function() Ui.Main.comActivo)
                            End Function)
         End Sub
 
