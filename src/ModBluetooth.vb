@@ -96,7 +96,8 @@ Module ModBluetooth
                         NombreBalizaBT = MySettings.NombreBalizaBT
                         MacBalizaBT = MySettings.MacBalizaBT
                     Else
-                        FilaLee = .dgvDispBT.CurrentRow.Index
+                        ' With no row picked (an empty grid) there is no current row: -1.
+                        FilaLee = If(.dgvDispBT.CurrentRow Is Nothing, -1, .dgvDispBT.CurrentRow.Index)
                         If FilaLee = -1 Then
                             MsgBoxOni(mvarCadenaTraduccion(640), vbExclamation, vbOKCancel)
                         End If

@@ -110,6 +110,12 @@ Public Class SerialTests
         Dim guardados = Ui.Run(Function() New String() {MySettings.PuertoCOM, MySettings.frmSeleccion_Modelo, MySettings.NombreBalizaBT, MySettings.MacBalizaBT})
         Using p As New EnlaceSerie(), b As New Baliza("--serial " & OTRO_EXTREMO & " --bt", "open at")
             Try
+                ' Connect with no device picked: the program says 640 first.
+                Assert.Equal(Ui.Texto(640), Ui.MensajesDe(Sub()
+                                                            Ui.Main.dgvDispBT.Rows.Clear()
+                                                            Ui.Main.pnlGridBluetooth.Visible = True
+                                                            Ui.Main.btnBTConectar.PerformClick()
+                                                        End Sub).FirstOrDefault())
                 Ui.Run(Sub()
                            Ui.Main.chkMainBluetooth.Visible = True
                            Ui.Main.chkMainBluetooth.Checked = True
