@@ -22,18 +22,7 @@ Public Class frmTelemandos
     ''' here: a missing device is reported by the frames that follow.
     ''' </summary>
     Public Function Test_Activar_Modo_PC() As Boolean
-        Try
-            Dim respuestaAsociadaIn As String = ""
-            Dim mTrama() As Byte = MontarTrama_SolicitudGeneral(COMANDO.MODO_PC, SUBCOMANDO_PC.MODO_ON, 0, 0)
-            If IsNothing(mTrama) Then Return False
-
-            EnviarTrama_EsperarRespuesta(mTrama, respuestaAsociadaIn, Tiempo_Espera_Modo_PC(), 5)
-
-            Return (respuestaAsociadaIn = "Ok")
-        Catch ex As Exception
-            Console.WriteLine("Test_Activar_Modo_PC: " & ex.Message)
-            Return False
-        End Try
+        Return Enviar_Modo_PC(SUBCOMANDO_PC.MODO_ON)
     End Function
 
     ''' <summary>
@@ -41,18 +30,26 @@ Public Class frmTelemandos
     ''' PC mode was not entered; the callers' error paths pass True to leave it in any case.
     ''' </summary>
     Public Sub Desactivar_Modo_PC(ByVal ModoPcActivado As Boolean)
-        Try
-            If ModoPcActivado = False Then Exit Sub
+        If ModoPcActivado Then Enviar_Modo_PC(SUBCOMANDO_PC.MODO_OFF)
+    End Sub
 
+    ''' <summary>
+    ''' Sends the PC mode frame with this subcommand; True when the device acknowledged it.
+    ''' </summary>
+    Private Function Enviar_Modo_PC(ByVal Subcomando As SUBCOMANDO_PC) As Boolean
+        Try
             Dim respuestaAsociadaIn As String = ""
-            Dim mTrama() As Byte = MontarTrama_SolicitudGeneral(COMANDO.MODO_PC, SUBCOMANDO_PC.MODO_OFF, 0, 0)
-            If IsNothing(mTrama) Then Exit Sub
+            Dim mTrama() As Byte = MontarTrama_SolicitudGeneral(COMANDO.MODO_PC, Subcomando, 0, 0)
+            If IsNothing(mTrama) Then Return False
 
             EnviarTrama_EsperarRespuesta(mTrama, respuestaAsociadaIn, Tiempo_Espera_Modo_PC(), 5)
+
+            Return (respuestaAsociadaIn = "Ok")
         Catch ex As Exception
-            Console.WriteLine("Desactivar_Modo_PC: " & ex.Message)
+            Console.WriteLine("Enviar_Modo_PC: " & ex.Message)
+            Return False
         End Try
-    End Sub
+    End Function
 
     ''' <summary>
     ''' The same wait per try as the configuration write: 1500 ms, or 3500 ms over MQTT.
