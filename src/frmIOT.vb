@@ -1,5 +1,3 @@
-Imports Syncfusion.WinForms.ListView
-
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmIOT
     Inherits System.Windows.Forms.Form
@@ -50,14 +48,8 @@ Partial Public Class frmIOT
             cmbIOTtiempoDRX.SelectedIndex = 0
 
             '--- Extensiones
-            For Each cmb As SfComboBox In {cmbGsmExt1_Funcionalidad, cmbGsmExt2_Funcionalidad, cmbGsmExt3_Funcionalidad}
-                cmb.DataSource = New List(Of String) From {" - ", "Input", "Output"}
-                cmb.SelectedIndex = 0
-            Next
-            For Each cmb As SfComboBox In {cmbGsmExt1_Modo, cmbGsmExt2_Modo, cmbGsmExt3_Modo}
-                cmb.DataSource = New List(Of String) From {"Off", "On"}
-                cmb.SelectedIndex = 0
-            Next
+            frmRadio.Rellenar_Combos_Extensiones({cmbGsmExt1_Funcionalidad, cmbGsmExt2_Funcionalidad, cmbGsmExt3_Funcionalidad},
+                                                 {cmbGsmExt1_Modo, cmbGsmExt2_Modo, cmbGsmExt3_Modo})
 
             '--- Detectar cambios de contenido (tras rellenar, para no marcar los valores iniciales)
             DetectarCambioDeContenido(Me)

@@ -27,14 +27,8 @@ Partial Public Class frmRadio
             cmbRadioPotencia.SelectedIndex = 0
 
             '--- Extensiones
-            For Each cmb As SfComboBox In {cmbRadioExt1_Funcionalidad, cmbRadioExt2_Funcionalidad, cmbRadioExt3_Funcionalidad}
-                cmb.DataSource = New List(Of String) From {" - ", "Input", "Output"}
-                cmb.SelectedIndex = 0
-            Next
-            For Each cmb As SfComboBox In {cmbRadioExt1_Modo, cmbRadioExt2_Modo, cmbRadioExt3_Modo}
-                cmb.DataSource = New List(Of String) From {"Off", "On"}
-                cmb.SelectedIndex = 0
-            Next
+            Rellenar_Combos_Extensiones({cmbRadioExt1_Funcionalidad, cmbRadioExt2_Funcionalidad, cmbRadioExt3_Funcionalidad},
+                                        {cmbRadioExt1_Modo, cmbRadioExt2_Modo, cmbRadioExt3_Modo})
 
             '--- Detectar cambios de contenido (tras rellenar, para no marcar los valores iniciales)
             DetectarCambioDeContenido(Me)
@@ -42,6 +36,20 @@ Partial Public Class frmRadio
         Catch ex As Exception
             Console.WriteLine("frmRadio.Inicializar_Formulario: " & ex.Message)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The extensions' function and mode combos, the same on this form and on frmIOT.
+    ''' </summary>
+    Friend Shared Sub Rellenar_Combos_Extensiones(funcionalidades As SfComboBox(), modos As SfComboBox())
+        For Each cmb As SfComboBox In funcionalidades
+            cmb.DataSource = New List(Of String) From {" - ", "Input", "Output"}
+            cmb.SelectedIndex = 0
+        Next
+        For Each cmb As SfComboBox In modos
+            cmb.DataSource = New List(Of String) From {"Off", "On"}
+            cmb.SelectedIndex = 0
+        Next
     End Sub
 
 End Class
