@@ -355,12 +355,13 @@ Partial Public Class frmMain : Inherits Form
         Try
 
             If MySettings.ActualizacionAuto = True Then
-                Dim cResultado As String = BuscarActualizaciones("https://updates.example/COORD/ESTABLE/" & "smartcom_coord.log", CTE_VERSION, True)
+                Dim carpeta As String = "https://updates.example/COORD/ESTABLE/"
+                Dim cResultado As String = BuscarActualizaciones(carpeta & "smartcom_coord.log", CTE_VERSION, True)
                 ' Any result other than these two opens the download form, not only a newer
                 ' version.
                 If cResultado <> "VERSION_ACTUALIZADA_OK" AndAlso cResultado <> "ERROR_CHANGELOG" Then
                     '--- Mostrar el formulario de descarga
-                    frmDownload.URL_DESCARGA = "https://updates.example/COORD/ESTABLE/" & cResultado
+                    frmDownload.URL_DESCARGA = carpeta & cResultado
                     frmDownload.ShowDialog()
                 End If
             End If
