@@ -9,7 +9,7 @@ Imports elnevo
 Public Class IpLinkTests
 
     ''' <summary>Chooses IP in the port combo, types 127.0.0.1 (or the given address) and the port, and clicks connect.</summary>
-    Private Shared Function Conectar(puerto As Integer, Optional direccion As String = "127.0.0.1") As List(Of String)
+    Friend Shared Function Conectar(puerto As Integer, Optional direccion As String = "127.0.0.1") As List(Of String)
         Ui.Run(Sub()
                    Ui.Main.cmbPuertos.SelectedItem = "IP"
                    Ui.Main.txtConIpIP.Text = direccion
@@ -27,7 +27,7 @@ Public Class IpLinkTests
     ''' link is still up, lets any box the closing raises go by, and puts back the port choice and
     ''' the settings that connecting saved.
     ''' </summary>
-    Private Shared Sub ConBaliza(argumentos As String, prueba As Action(Of Baliza))
+    Friend Shared Sub ConBaliza(argumentos As String, prueba As Action(Of Baliza))
         Ui.Form()
         Dim ajustes = Ui.Run(Function() ModSettings.MySettings)
         Dim puerto = Ui.Run(Function() Ui.Main.cmbPuertos.SelectedIndex)

@@ -6,44 +6,19 @@ Imports elnevo
 ''' </summary>
 Public Class NoteTests
 
-    ''' <summary>Chooses IP, connects to the stand-in on this port as a user does, runs the test,
-    ''' then disconnects and puts the port choice and its settings back.</summary>
-    Private Shared Sub ConEnlaceIP(puerto As Integer, prueba As Action)
-        Ui.Form()
-        Dim ajustes = Ui.Run(Function() ModSettings.MySettings)
-        Dim antes = Ui.Run(Function() Ui.Main.cmbPuertos.SelectedIndex)
-        Try
-            Ui.Run(Sub()
-                       Ui.Main.cmbPuertos.SelectedItem = "IP"
-                       Ui.Main.txtConIpIP.Text = "127.0.0.1"
-                       Ui.Main.nudConIpPuerto.Value = puerto
-                       Ui.Main.btnConIpConectar.PerformClick()
-                   End Sub)
-            Assert.True(Ui.Run(Function() ModComunicaciones.mvarConectadoxIP))
-            prueba()
-        Finally
-            Ui.Run(Sub()
-                       If ModComunicaciones.mvarConectadoxIP Then Ui.Main.btnConIpConectar.PerformClick()
-                       Ui.Main.cmbPuertos.SelectedIndex = antes
-                       ModSettings.MySettings = ajustes
-                       ModSettings.MySettings.Save()
-                   End Sub)
-        End Try
-    End Sub
-
     <Fact>
     Public Sub ANoteWrittenToTheBeaconIsReadBackIntoTheNotePanel()
         Dim f = ModConstantes.fConfiguracion
-        Using b As New Baliza("--ip 47131")
-            ConEnlaceIP(47131,
-                Sub()
-                    ' The stand-in has no note: the read says so through the marker.
+        IpLinkTests.ConBaliza("--ip 47131",
+                Sub(b)
+                    Assert.Empty(IpLinkTests.Conectar(47131))
+                    Assert.True(Ui.Run(Function() ModComunicaciones.mvarConectadoxIP))
+                    ' The stand-in has no note: the read button's read says so through the marker.
                     Ui.Run(Sub()
                                Ui.Main.btnConfiguracion.PerformClick()
                                f.mvarExisteNota = True
-                               Ui.Main.SolicitarConfiguracion_Baliza(SUBCOMANDO_LECTURA.ESTADO_PARTE_1, 2000, 2)
-                               f.AvisoExistecia_NotaPro()
                            End Sub)
+                    Assert.Equal({Ui.Texto(444)}, Ui.MensajesDe(Sub() Ui.Main.btnLeerBaliza.PerformClick()))
                     Assert.False(Ui.Run(Function() f.mvarExisteNota OrElse f.picExisteNota.Visible))
 
                     Ui.Run(Sub() f.btnConfNotaInfo.PerformClick())
@@ -65,7 +40,6 @@ Public Class NoteTests
                     Assert.Equal("Lamp changed, next check in March", Ui.Run(Function() f.txtConfNota.Text))
                     Ui.Run(Sub() f.btnCerrar2.PerformClick())
                 End Sub)
-        End Using
     End Sub
 
     <Fact>
