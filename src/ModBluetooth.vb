@@ -100,6 +100,11 @@ Module ModBluetooth
                         FilaLee = If(.dgvDispBT.CurrentRow Is Nothing, -1, .dgvDispBT.CurrentRow.Index)
                         If FilaLee = -1 Then
                             MsgBoxOni(mvarCadenaTraduccion(640), vbExclamation, vbOKCancel)
+                            .Cursor = Cursors.Default
+                            .btnBTConectar.Enabled = True
+                            .btnBTRefrescar.Enabled = True
+                            DesconectarCom()
+                            Exit Sub
                         End If
 
                         NombreBalizaBT = .dgvDispBT(0, FilaLee).Value
@@ -557,14 +562,15 @@ Module ModBluetooth
 
 
                     ' During a scan every complete chunk, ending in CrLf, goes straight into the
-                    ' grid. Until +INQE arrives the reply is replaced by "OK" & vbCrLf, which is
-                    ' what Descubrir_Dispositivos_BT tests for. Later chunks are appended after
-                    ' that text.
+                    ' grid until +INQE arrives, and the reply is then replaced by "OK" & vbCrLf,
+                    ' which is what Descubrir_Dispositivos_BT tests for. Later chunks are appended
+                    ' after that text; the one with +INQE is returned, and Descubrir_Dispositivos_BT
+                    ' adds its devices.
                     If InStr(TramaStr, "INQ4") > 0 Then
                         If InStr(EnviarTrama_esperarRespuesta_Conexion_BT, vbCrLf) > 0 And EnviarTrama_esperarRespuesta_Conexion_BT.EndsWith(vbCrLf) Then
-                            'Rellenar grid dispositivos Bluetooth 
-                            IncluirDispositivosGridBluetooth(EnviarTrama_esperarRespuesta_Conexion_BT)
                             If InStr(EnviarTrama_esperarRespuesta_Conexion_BT, "+INQE") = 0 Then
+                                'Rellenar grid dispositivos Bluetooth 
+                                IncluirDispositivosGridBluetooth(EnviarTrama_esperarRespuesta_Conexion_BT)
                                 EnviarTrama_esperarRespuesta_Conexion_BT = "OK" & vbCrLf
                             Else
                                 Exit For

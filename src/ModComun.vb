@@ -112,9 +112,9 @@ Module ModComun
     ''' </summary>
     Public Sub Mi_Sleep(MiliSegundosIn As Integer)
         Try
-            Dim Hora_inicial = New TimeSpan(Now.Day, Now.Hour, Now.Minute, Now.Second, Now.Millisecond)
-            Dim Hora_deseada = Hora_inicial.Add(New TimeSpan(0, 0, 0, 0, MiliSegundosIn))
-            Do Until New TimeSpan(Now.Day, Now.Hour, Now.Minute, Now.Second, Now.Millisecond) >= Hora_deseada
+            Dim Hora_inicial = Now
+            Dim Hora_deseada = Hora_inicial.AddMilliseconds(MiliSegundosIn)
+            Do Until Now >= Hora_deseada
                 Try : Application.DoEvents() : Catch ex As System.Exception : End Try
             Loop
         Catch ex As System.Exception
@@ -324,8 +324,8 @@ Module ModComun
                     fRadio.mvarFormularioModificado = True
                 Case fConfiguracion.Name
                     fConfiguracion.mvarFormularioModificado = True
-                Case fRadio.Name
-                    fRadio.mvarFormularioModificado = True
+                Case fIOT.Name
+                    fIOT.mvarFormularioModificado = True
                 Case fTelemandos.Name
                     fTelemandos.mvarFormularioModificado = True
             End Select
@@ -581,11 +581,11 @@ Module ModComun
 
                 '*** Ahora examinamos si hay parte decimal y la separamos del entero. la parte entera la asignamos naturalmente, con la parte decimal tenemos que hacer manipulaciones para poder dividirla en dos bytes
                 Dim arr() As String = Nothing
-                ' The decimal digits are taken as a whole number. Minutes must therefore carry
-                ' exactly four decimals to round-trip: "15.4660" gives 4660 = 18×256 + 52, but
-                ' "15.5" gives 5, not 5000. Minutes with no decimal point, or with a fraction
-                ' above 65535, raise an exception and return five zero bytes.
-                arr = Split(CoordMinutos, ".")
+                ' The first four decimal digits, padded with zeros, are taken as a whole number
+                ' of ten-thousandths: "15.4660" gives 4660 = 18×256 + 52, "15.5" gives 5000 and
+                ' "15" gives 0.
+                arr = Split(CoordMinutos & ".", ".")
+                arr(1) = Left(arr(1) & "0000", 4)
                 Return_Bytes(0) = CByte(CoordGrados)
                 Return_Bytes(1) = CByte(arr(0))
                 Return_Bytes(2) = CByte(CLng(arr(1)) \ 256)

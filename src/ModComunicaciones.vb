@@ -478,11 +478,14 @@ Module ModComunicaciones
                                     Inicio = False
                                     ' Byte 11 of the first verified frame gives how many further
                                     ' frames follow, and that first frame is not added to the
-                                    ' list. With a count of 0 the function still waits for one
-                                    ' more frame, because the count is only compared after a frame
-                                    ' is added.
+                                    ' list. With a count of 0 the exchange ends here with an empty
+                                    ' list.
                                     NumRespuestasEsperadas = datoLeido(11)
                                     datoLeido = Nothing
+                                    If NumRespuestasEsperadas = 0 Then
+                                        RespuestaValorada = "Ok"
+                                        Exit For
+                                    End If
                                 Else
                                     listaRespuestas.Add(ArrayCopy(datoLeido))
                                     datoLeido = Nothing
@@ -825,7 +828,7 @@ NoRespuestaNiError_Comunicaciones_ComOcupado:
                             Return datoTmp
                         Else
                             'Hemos recibido la trama con bytes restantes del anterior mensaje => limpiamos estos bytes extras con un nuevo redim
-                            ReDim datoTmp0(tramaRespuesta.Length - newLength)
+                            ReDim datoTmp0(tramaRespuesta.Length - newLength - 1)
                             Array.Copy(tramaRespuesta, newLength, datoTmp0, 0, tramaRespuesta.Length - newLength)
                             Return datoTmp0
                         End If
@@ -1162,6 +1165,10 @@ NoRespuestaNiError_Comunicaciones_ComOcupado:
                         Dim resulBT = EnviarTrama_OtrosDispositivos(tramaEnvio, tramaRespValorada, 4000, 3)
                         DesconectarCom()
                         If resulBT Then Return "DISPOSITIVO_MF08"
+                    Case Else
+                        ' A model with no probe of its own: the port opened above is closed, so
+                        ' the 9600 baud probe below opens it at its own rate.
+                        DesconectarCom()
                 End Select
             End If
 

@@ -243,6 +243,8 @@ Module ModControles
     ''' </summary>
     Public Function Rellenar_Controles_CONFIGURACION(ByVal TramaIn As Byte()) As Boolean
         Dim posicion As Integer
+        ' As in the other parsers, a failure shows the position reached and resumes after it.
+        On Error GoTo _Err
 
         ''NOTA: En la primera version se pensó que la trama se componìa de dos subtramas uno de 60 y otra de 60. Posteriormente se unificaron, y se dejó posiciòn de resreva. 
         Dim mvarPosicionIniTrama As Integer = (TramaIn(7) * 65536) + (TramaIn(8) * 256) + TramaIn(9)

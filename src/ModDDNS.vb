@@ -24,6 +24,8 @@ Module modDDNS
         Dim sr As StreamReader = New StreamReader(vResponse.GetResponseStream)
 
         pIP = sr.ReadToEnd()
+        sr.Close()
+        vResponse.Close()
         If ValidarIP(pIP) Then Return pIP
 
 
@@ -35,6 +37,8 @@ Module modDDNS
         sr = New StreamReader(vResponse.GetResponseStream)
 
         pIP = sr.ReadToEnd()
+        sr.Close()
+        vResponse.Close()
         If ValidarIP(pIP) Then Return pIP
 
         'Try servidor 3 - icanhazip.com
@@ -45,6 +49,8 @@ Module modDDNS
         sr = New StreamReader(vResponse.GetResponseStream)
 
         pIP = sr.ReadToEnd()
+        sr.Close()
+        vResponse.Close()
         If ValidarIP(pIP) Then Return pIP
 
         'End of it 

@@ -97,10 +97,13 @@ Module ModMsgBox
             Else
                 mvarForm.ShowDialog()
             End If
+            mvarForm.Dispose()
 
             Return mvarRespuestaMsgBoxOni
 
         Catch ex As Exception
+            ' A box that could not be shown counts as No, never as a confirmation.
+            Return MsgBoxResult.No
         End Try
     End Function
 

@@ -74,7 +74,8 @@ Module ModSettings
                 sConfig.AppSettings.Settings("ConexionMQTT_Direccion").Value = MySettings.ConexionMQTT_Direccion
                 sConfig.AppSettings.Settings("ConexionMQTT_Puerto").Value = MySettings.ConexionMQTT_Puerto
                 sConfig.AppSettings.Settings("ConexionMQTT_Usuario").Value = MySettings.ConexionMQTT_Usuario
-                sConfig.AppSettings.Settings("ConexionMQTT_Pass").Value = MySettings.ConexionMQTT_Pass
+                ' The broker password is stored protected for the current user, not as plain text.
+                sConfig.AppSettings.Settings("ConexionMQTT_Pass").Value = ProtegerTexto(MySettings.ConexionMQTT_Pass)
                 sConfig.AppSettings.Settings("ConexionMQTT_Ssl").Value = MySettings.ConexionMQTT_Ssl
                 sConfig.AppSettings.Settings("ConexionMQTT_Topic").Value = MySettings.ConexionMQTT_Topic
 
@@ -195,7 +196,7 @@ Module ModSettings
             If vbleIn = "ConexionMQTT_Direccion" Then MySettings.ConexionMQTT_Direccion = valueIn
             If vbleIn = "ConexionMQTT_Puerto" Then MySettings.ConexionMQTT_Puerto = valueIn
             If vbleIn = "ConexionMQTT_Usuario" Then MySettings.ConexionMQTT_Usuario = valueIn
-            If vbleIn = "ConexionMQTT_Pass" Then MySettings.ConexionMQTT_Pass = valueIn
+            If vbleIn = "ConexionMQTT_Pass" Then MySettings.ConexionMQTT_Pass = DesprotegerTexto(valueIn)
             If vbleIn = "ConexionMQTT_Ssl" Then MySettings.ConexionMQTT_Ssl = valueIn
             If vbleIn = "ConexionMQTT_Topic" Then MySettings.ConexionMQTT_Topic = valueIn
 
@@ -207,6 +208,27 @@ Module ModSettings
 
     End Sub
 
+
+    ''' <summary>
+    ''' Encrypts a secret for the current user (ProtectedData) and gives it as Base64 text; empty
+    ''' text stays empty.
+    ''' </summary>
+    Private Function ProtegerTexto(Texto As String) As String
+        If Texto = "" Then Return ""
+        Return Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(Texto), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+    End Function
+
+    ''' <summary>
+    ''' Reverses ProtegerTexto. Text that was not protected, as in a file saved before the
+    ''' password was, comes back as it is.
+    ''' </summary>
+    Private Function DesprotegerTexto(Texto As String) As String
+        Try
+            Return System.Text.Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(Texto), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+        Catch ex As Exception
+            Return Texto
+        End Try
+    End Function
 
     Public Sub Establecer_Fichero_Configuracion()
         ' Origen: frmSplash

@@ -111,9 +111,13 @@ Public Class clsCliente
             Do While ((Now.Subtract(t_ini).TotalMilliseconds < timeout) And (Not Existe_Respuesta))
                 Application.DoEvents()
             Loop
-            Dim mTemp As String = UltimosDatosRecibidos
-            UltimosDatosRecibidos = ""
-            Return mTemp
+            ' The reader thread appends under the same lock, so nothing arrives between the copy
+            ' and the clear.
+            SyncLock Me
+                Dim mTemp As String = UltimosDatosRecibidos
+                UltimosDatosRecibidos = ""
+                Return mTemp
+            End SyncLock
         Catch ex As Exception
             Return ""
         End Try
@@ -122,8 +126,8 @@ Public Class clsCliente
 
     Public Sub Desconectar()
         Try
-            Stm.Close()
-            Stm.Dispose()
+            If Stm IsNot Nothing Then Stm.Close()
+            If Stm IsNot Nothing Then Stm.Dispose()
             m_EstoyConectadoTCPIP = False
             m_EstoyConectadoGPRS = False
             If tcpClnt IsNot Nothing Then tcpClnt.Close()
@@ -184,7 +188,9 @@ Public Class clsCliente
                 ' Only the text left after internal frames are removed counts as the reply
                 ' LeerDatos waits for.
                 If bytesLeidos <> "" Then
-                    UltimosDatosRecibidos += bytesLeidos
+                    SyncLock Me
+                        UltimosDatosRecibidos += bytesLeidos
+                    End SyncLock
                     Existe_Respuesta = True
                 End If
 
@@ -214,7 +220,7 @@ Public Class clsCliente
                 If pos_Fin > 0 Then
                     trama = Mid(DatosIn, pos_Ini, pos_Fin)
                     If pos_Ini > 1 Then resto = Mid(DatosIn, 1, pos_Ini - 1)
-                    If (pos_Ini + pos_Fin) < DatosIn.Length Then resto += Mid(DatosIn, pos_Ini + pos_Fin, DatosIn.Length)
+                    If (pos_Ini + pos_Fin) <= DatosIn.Length Then resto += Mid(DatosIn, pos_Ini + pos_Fin, DatosIn.Length)
                     DatosIn = resto
                 End If
             End If

@@ -3,6 +3,11 @@ Partial Public Class frmIOT
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
+    ''' Set by ModComun when a control of this form changes.
+    ''' </summary>
+    Public mvarFormularioModificado As Boolean = False
+
+    ''' <summary>
     ''' InitializeComponent must run before anything else touches the form. Until it does, every
     ''' control field is Nothing and no Handles-clause handler is attached.
     ''' </summary>

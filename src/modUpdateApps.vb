@@ -49,6 +49,7 @@ Module modUpdateApps
                 If EsRevisionAutomaticaIn = False Then
                     MsgBoxOni(mvarCadenaTraduccion(590), MsgBoxStyle.Information)
                 End If
+                response.Close()
                 Return "ERROR_CHANGELOG"
             End If
 

@@ -149,6 +149,26 @@ Public Class GprsTests
         End Try
     End Sub
 
+    ''' <summary>The client takes the internal frames out of what it receives and keeps the rest.</summary>
+    <Fact>
+    Public Sub TheReplyKeepsTheTextAroundAnInternalFrame()
+        Dim servidor As New TcpListener(IPAddress.Loopback, 47114)
+        servidor.Start()
+        Dim cliente As New clsCliente("127.0.0.1", 47114)
+        Try
+            Ui.Run(Sub() cliente.Conectar())
+            Using enlace = servidor.AcceptTcpClient()
+                Dim datos = Encoding.ASCII.GetBytes("ab[MSG_INT:x]c")
+                enlace.GetStream().Write(datos, 0, datos.Length)
+                Assert.Equal("abc", Ui.Run(Function() cliente.LeerDatos(5000)))
+                Ui.Run(Sub() cliente.Desconectar())
+            End Using
+        Finally
+            servidor.Stop()
+            Ui.Run(Sub() ModComunicaciones.mvarDatosRecibidosCOM = {})
+        End Try
+    End Sub
+
     <Fact>
     Public Sub AMalformedGatewayAddressSays688AndDoesNotConnect()
         Dim servidor As New TcpListener(IPAddress.Loopback, 47113)

@@ -28,14 +28,21 @@ Public Class IpLinkTests
     ''' the settings that connecting saved.
     ''' </summary>
     Friend Shared Sub ConBaliza(argumentos As String, prueba As Action(Of Baliza))
+        ConEnlace(Sub()
+                      Using b As New Baliza(argumentos)
+                          prueba(b)
+                          If Ui.Run(Function() ModComunicaciones.mvarConectadoxIP) Then Ui.Run(Sub() Ui.Main.btnConIpConectar.PerformClick())
+                      End Using
+                  End Sub)
+    End Sub
+
+    ''' <summary>The same around a test that brings its own peer and closes the link itself.</summary>
+    Private Shared Sub ConEnlace(prueba As Action)
         Ui.Form()
         Dim ajustes = Ui.Run(Function() ModSettings.MySettings)
         Dim puerto = Ui.Run(Function() Ui.Main.cmbPuertos.SelectedIndex)
         Try
-            Using b As New Baliza(argumentos)
-                prueba(b)
-                If Ui.Run(Function() ModComunicaciones.mvarConectadoxIP) Then Ui.Run(Sub() Ui.Main.btnConIpConectar.PerformClick())
-            End Using
+            prueba()
         Finally
             Threading.Thread.Sleep(500)
             Ui.Esperar(Function() Not Application.OpenForms.OfType(Of frmMsgbox)().Any(Function(f) f.Visible), 3000)
@@ -220,6 +227,41 @@ Public Class IpLinkTests
                    ModComunicaciones.FiltrarInicioTrama_VerificarTrama(who, pedidaWho, ok, True)
                    Assert.False(ok)
                End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A multi-frame exchange whose first reply counts no further frames ends with that reply, over
+    ''' the IP link to a peer of the test's own.
+    ''' </summary>
+    <Fact>
+    Public Sub AFirstReplyCountingNoFurtherFramesEndsTheExchange()
+        Dim servidor As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 47106)
+        servidor.Start()
+        Try
+            ConEnlace(
+                Sub()
+                    Conectar(47106)
+                    Using enlace = servidor.AcceptTcpClient()
+                        Dim pedida = ModControles.MontarTrama_SolicitudGeneral(ModConstantes.COMANDO.LECTURA, 0, 179, 4)
+                        Dim contestar = Threading.Tasks.Task.Run(Sub()
+                                                                     enlace.GetStream().Read(New Byte(pedida.Length - 1) {}, 0, pedida.Length)
+                                                                     Dim r = Respuesta(pedida, 0)
+                                                                     enlace.GetStream().Write(r, 0, r.Length)
+                                                                 End Sub)
+                        Dim inicio = Date.Now
+                        Assert.Equal("Ok 0", Ui.Run(Function()
+                                                        Dim valorada As String = ""
+                                                        Dim lista = ModComunicaciones.EnviarTrama_EsperarRespuesta_Multiple(pedida, valorada, 3000, 1)
+                                                        Return valorada & " " & If(lista Is Nothing, "-", CStr(lista.Count))
+                                                    End Function))
+                        Assert.True((Date.Now - inicio).TotalMilliseconds < 3000)
+                        contestar.Wait()
+                        Ui.Run(Sub() Ui.Main.btnConIpConectar.PerformClick())
+                    End Using
+                End Sub)
+        Finally
+            servidor.Stop()
+        End Try
     End Sub
 
 End Class

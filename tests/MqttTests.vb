@@ -67,9 +67,12 @@ Public Class MqttTests
                     Ui.Run(Sub() Ui.Main.btnMQTTGuardar.PerformClick())
                     Dim fichero = IO.File.ReadAllText(Ui.Run(Function() ModSettings.sConfig.FilePath))
                     For Each par In {"Topic"" value=""t7lee", "Direccion"" value=""127.0.0.1", "Puerto"" value=""1883",
-                                     "Usuario"" value=""usuario7", "Pass"" value=""clave7", "Ssl"" value=""0"}
+                                     "Usuario"" value=""usuario7", "Ssl"" value=""0"}
                         Assert.Contains("key=""ConexionMQTT_" & par & """", fichero)
                     Next
+                    ' The password is kept, but not as plain text.
+                    Assert.Contains("key=""ConexionMQTT_Pass"" value=""", fichero)
+                    Assert.DoesNotContain("clave7", fichero)
                     Ui.Run(Sub()
                                Ui.Main.txtMqttTopic.Text = ""
                                Ui.Main.txtConMQTT_Usuario.Text = ""

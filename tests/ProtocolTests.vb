@@ -12,4 +12,12 @@ Public Class ProtocolTests
         Assert.Equal(CUShort(&H75A8), ModComun.CalcularCRC16(copia, copia.Length - 3, False))
     End Sub
 
+    ''' <summary>Degrees, minutes, the minutes' first four decimals in two bytes, the direction.</summary>
+    <Fact>
+    Public Sub CoordinateMinutesKeepTheirDecimalsWhateverTheirNumber()
+        Assert.Equal(New Byte() {43, 15, 18, 52, 78}, ModComun.CoordenadasGeograficasToBytes("43", "15.4660", "N"))
+        Assert.Equal(New Byte() {43, 15, 19, 136, 78}, ModComun.CoordenadasGeograficasToBytes("43", "15.5", "N"))
+        Assert.Equal(New Byte() {8, 59, 0, 0, 87}, ModComun.CoordenadasGeograficasToBytes("8", "59", "W"))
+    End Sub
+
 End Class

@@ -110,12 +110,12 @@ Public Class SerialTests
         Dim guardados = Ui.Run(Function() New String() {MySettings.PuertoCOM, MySettings.frmSeleccion_Modelo, MySettings.NombreBalizaBT, MySettings.MacBalizaBT})
         Using p As New EnlaceSerie(), b As New Baliza("--serial " & OTRO_EXTREMO & " --bt", "open at")
             Try
-                ' Connect with no device picked: the program says 640 first.
-                Assert.Equal(Ui.Texto(640), Ui.MensajesDe(Sub()
+                ' Connect with no device picked: the program says 640 and stops there.
+                Assert.Equal({Ui.Texto(640)}, Ui.MensajesDe(Sub()
                                                             Ui.Main.dgvDispBT.Rows.Clear()
                                                             Ui.Main.pnlGridBluetooth.Visible = True
                                                             Ui.Main.btnBTConectar.PerformClick()
-                                                        End Sub).FirstOrDefault())
+                                                        End Sub))
                 Ui.Run(Sub()
                            Ui.Main.chkMainBluetooth.Visible = True
                            Ui.Main.chkMainBluetooth.Checked = True
@@ -184,7 +184,8 @@ Public Class SerialTests
     End Sub
 
     ''' <summary>A silent beacon: the read times out, the probe starts, and a click on its label
-    ''' stops it at once; the read ends with the program's time-out message.</summary>
+    ''' stops it at once; the read ends with the program's time-out message. Then the probe after a
+    ''' WHO that named an unknown model.</summary>
     <Fact>
     Public Sub SilentBeaconProbeStopsOnTheLabelClick()
         Using p As New EnlaceSerie(), b As New Baliza("--serial " & OTRO_EXTREMO & " --silent", "open at")
@@ -197,6 +198,19 @@ Public Class SerialTests
             Assert.False(CBool(Ui.Main.EndInvoke(lectura)))
             Assert.True((Date.Now - clic).TotalSeconds < 5)
             Assert.Contains(Ui.Texto(530), Ui.Mensajes.Skip(desde))
+
+            ' After a WHO that named a model with no probe of its own, the 9600 baud probe opens
+            ' the port at 9600.
+            Try
+                ModConstantes.PRIMER_INTENTO_DE_CONEXION = True
+                ModComunicaciones.mvarTipoDispositivoSegunTramaWho = "XYZ"
+                Dim sonda = Ui.Main.BeginInvoke(New Func(Of String)(AddressOf ModComunicaciones.Comprobacion_Otros_Dispositivos))
+                Assert.True(Ui.Esperar(Function() Ui.Main.comActivo.IsOpen AndAlso Ui.Main.comActivo.BaudRate = 9600, 30000))
+                Ui.Run(Sub() GetType(frmMain).GetMethod("LblOtrosDispositivos_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ui.Main, {Ui.Main.lblOtrosDispositivos, EventArgs.Empty}))
+                Ui.Main.EndInvoke(sonda)
+            Finally
+                ModComunicaciones.mvarTipoDispositivoSegunTramaWho = ""
+            End Try
         End Using
     End Sub
 

@@ -181,12 +181,14 @@ Public Class StartTests
                        ModSettings.MySettings.PuertoCOM = "COM9"
                        ModSettings.MySettings.ActualizacionAuto = False
                        ModSettings.MySettings.ConexionMQTT_Ssl = 3
+                       ModSettings.MySettings.ConexionMQTT_Pass = "clave ñ"
                        ModSettings.MySettings.Save()
                        ModSettings.Establecer_Fichero_Configuracion()
                    End Sub)
             Assert.Equal("COM9", ModSettings.MySettings.PuertoCOM)
             Assert.False(ModSettings.MySettings.ActualizacionAuto)
             Assert.Equal(3, ModSettings.MySettings.ConexionMQTT_Ssl)
+            Assert.Equal("clave ñ", ModSettings.MySettings.ConexionMQTT_Pass)
             Assert.Equal("ENG", ModSettings.MySettings.Idioma)
         Finally
             Ui.Run(Sub()
