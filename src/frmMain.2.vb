@@ -63,7 +63,7 @@ Partial Public Class frmMain
         End Get
     End Property
 
-    Private Sub lblTituloGrid_MouseDown(sender As Object, e As MouseEventArgs) Handles lblTituloGrid.MouseDown, pnlTituloGrid.MouseMove
+    Private Sub lblTituloGrid_MouseDown(sender As Object, e As MouseEventArgs) Handles lblTituloGrid.MouseDown, pnlTituloGrid.MouseDown
         ReleaseCapture()
         ' Releasing the mouse capture first lets WM_SYSCOMMAND with SC_MOVE plus the caption
         ' hit code start the system drag loop, so the Bluetooth panel follows the mouse like a

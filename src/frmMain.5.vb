@@ -241,6 +241,7 @@ Partial Public Class frmMain
                     End If
                 Else
                     'SINO HAY RESPUESTA DESCONECTAR Y SALIR.
+                    frmTelemandos.Desactivar_Modo_PC(ModoTest)
                     DesconectarCom()
                     Return False
                 End If
@@ -319,9 +320,6 @@ Partial Public Class frmMain
 
             'CONFIGURANDO VARIABLES DE COMPORTAMIENTO
             ActivarBaliza_Lectura(True)
-            ' Stays False for the whole read and is set back to True on both the normal and the
-            ' exception path.
-            mvarModificandoUsuario = False
 
             'CONECTAR LA COMUNICACION CON LOS PARAMETROS SELECCIONADOS
             ConectarCom(38400, False)
@@ -353,6 +351,10 @@ Partial Public Class frmMain
                 End If
             End If
 
+
+            ' Cleared once the link is up, stays False for the whole read and is set back to True
+            ' on both the normal and the exception path.
+            mvarModificandoUsuario = False
 
             Me.Cursor = Cursors.WaitCursor
 
@@ -505,10 +507,11 @@ Partial Public Class frmMain
                 If ProcesadoComun_RespuestaValorada(respuestaAsociadaIn) = True Then
                     System.Console.WriteLine("--- PROCESO TRAMA RESPUESTA ---")
                     If Procesar_Trama_Respuesta(mRespuesta) = True Then
-                        progBarMain.Value += valorCadaTrama
+                        progBarMain.Value = Math.Min(progBarMain.Value + valorCadaTrama, 100)
                         progBarMain.Refresh()
                     Else
-
+                        frmTelemandos.Desactivar_Modo_PC(modoTest)
+                        DesconectarCom()
                         Return False
                     End If
                 Else
@@ -572,7 +575,7 @@ Partial Public Class frmMain
             pos.X = mLeft
             pos.Y = mTop
 
-            WinAPI.SetCursorPos(pos)
+            WinAPI.SetCursorPos(pos.X, pos.Y)
         Catch ex As Exception
 
         End Try

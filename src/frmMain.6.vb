@@ -577,7 +577,7 @@ Partial Public Class frmMain
 
                 '=======================================
 
-                ClienteGPRS = New clsCliente(txtDireccionPasarelaGRPS.Text, CInt(nudServerPort.Value))
+                ClienteGPRS = New clsCliente(txtDireccionPasarelaGRPS.Text.Replace(",", "."), CInt(nudServerPort.Value))
 
                 ' The form is repainted before connecting so the wait cursor shows while Conectar
                 ' runs on the UI thread.
@@ -590,7 +590,7 @@ Partial Public Class frmMain
                 Cursor = Cursors.Default
 
                 ' Address and port are saved whether or not the connection succeeds.
-                MySettings.ConexionGPRS_IP = txtDireccionPasarelaGRPS.Text
+                MySettings.ConexionGPRS_IP = txtDireccionPasarelaGRPS.Text.Replace(",", ".")
                 MySettings.ConexionGPRS_Puerto = nudServerPort.Value
                 MySettings.Save()
 

@@ -43,14 +43,14 @@ Partial Public Class frmMain
                     MsgBoxOni(mvarCadenaTraduccion(688), MsgBoxStyle.Information, MsgBoxStyle.OkCancel, mvarCadenaTraduccion(689))
                     Exit Sub
                 End If
-                ClienteIP = New clsCliente(txtConIpIP.Text, CInt(nudConIpPuerto.Value))
+                ClienteIP = New clsCliente(txtConIpIP.Text.Replace(",", "."), CInt(nudConIpPuerto.Value))
 
                 Me.Cursor = Cursors.WaitCursor
                 Me.Refresh()
                 ClienteIP.Conectar()
                 Me.Cursor = Cursors.Default
 
-                MySettings.ConexionIP_IP = txtConIpIP.Text
+                MySettings.ConexionIP_IP = txtConIpIP.Text.Replace(",", ".")
                 MySettings.ConexionIP_Puerto = nudConIpPuerto.Value
                 MySettings.Save()
                 If ClienteIP.EstoyConectadoServidoTCPIP Then
@@ -150,7 +150,7 @@ Partial Public Class frmMain
 
 #Region " GESTIÓN MQTT "
 
-    Private Sub lblTituloMqtt_MouseDown(sender As Object, e As MouseEventArgs) Handles lblTituloMqtt.MouseMove
+    Private Sub lblTituloMqtt_MouseDown(sender As Object, e As MouseEventArgs) Handles lblTituloMqtt.MouseDown
 
         Call ReleaseCapture()
         Call SendMessage(pnlMQTTconf.Handle, &H112, &HF012, 0)

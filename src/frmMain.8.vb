@@ -143,9 +143,10 @@ Partial Public Class frmMain
             If Not IsNumeric(mvarFirmwareBaliza) Then Exit Sub
 
             If mvarTipoBaliza = 10 Then 'COORDINADORES
-                ' The text is compared as a number, so "2.10" reads as 2.1 and falls below 2.9.
+                ' Major and minor are compared as whole numbers, so "2.10" is above 2.9.
                 ' "0.00" always hides and unchecks SSL.
-                If IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza < 2.9 Then
+                Dim VersionFw As String() = Split(mvarFirmwareBaliza & ".0", ".")
+                If IsNumeric(mvarFirmwareBaliza) AndAlso (Val(VersionFw(0)) < 2 OrElse (Val(VersionFw(0)) = 2 AndAlso Val(VersionFw(1)) < 9)) Then
                     fIOT.chkIotSSL.Checked = False
                     fIOT.chkIotSSL.Visible = False
                 Else

@@ -138,7 +138,10 @@ Public Class IpLinkTests
                 Assert.False(Ui.Run(Function() ModComunicaciones.mvarConectadoxIP))
                 Assert.DoesNotContain("Connection from", b.Salida)
 
-                Assert.Empty(Conectar(47103))
+                ' Commas for points pass the check and connect as the address they stand for.
+                Assert.Empty(Conectar(47103, "127,0,0,1"))
+                Assert.True(Ui.Run(Function() ModComunicaciones.mvarConectadoxIP))
+                Assert.Equal("127.0.0.1", ModSettings.MySettings.ConexionIP_IP)
                 Dim desde As Integer
                 SyncLock Ui.Mensajes
                     desde = Ui.Mensajes.Count
@@ -181,6 +184,21 @@ Public Class IpLinkTests
         Assert.True(comprobar("VersionValidaSoftware", ""))
         Assert.False(comprobar("VersionValidaSoftware", "0.0.12"))
         Assert.False(comprobar("VersionValidaSoftware", "0.1"))
+
+        ' The SSL option shows from firmware 2.9 on, minor numbers taken whole.
+        Dim firmware = ModConstantes.mvarFirmwareBaliza
+        Try
+            For Each caso In {("2.8", False), ("0.00", False), ("3", True), ("2.10", True)}
+                Assert.Equal(caso.Item2, Ui.Run(Function()
+                                                    ModConstantes.fIOT.chkIotSSL.Checked = True
+                                                    ModConstantes.mvarFirmwareBaliza = caso.Item1
+                                                    Ui.Main.VisualizarControles_Telecontrol_IOT_SSL_SegunFirmware()
+                                                    Return ModConstantes.fIOT.chkIotSSL.Checked
+                                                End Function))
+            Next
+        Finally
+            Ui.Run(Sub() ModConstantes.mvarFirmwareBaliza = firmware)
+        End Try
     End Sub
 
     ''' <summary>"#CRD", length, bytes 5..9 of the request, 1, the data, CRC.</summary>

@@ -151,6 +151,10 @@ Public Class MqttTests
                 Assert.False(Ui.Run(Function() ModComunicaciones.mvarConectadoxMQTT))
                 Assert.Equal(antes, Estado())
                 Assert.Equal({"START", "True"}, Ui.Run(Function() {CStr(Ui.Main.btnConMQTTConectar.Tag), CStr(Ui.Main.btnMQTTConfig.Enabled)}))
+
+                ' A read with the link down says so and leaves the user's edits tracked.
+                Assert.Equal({Ui.Texto(684)}, Ui.MensajesDe(Sub() Ui.Main.btnLeerBaliza.PerformClick()))
+                Assert.True(ModConstantes.mvarModificandoUsuario)
             End Sub)
     End Sub
 

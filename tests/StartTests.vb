@@ -1,5 +1,6 @@
 Imports System.Configuration
 Imports System.IO
+Imports System.Reflection
 Imports elnevo
 
 ''' <summary>
@@ -51,6 +52,21 @@ Public Class StartTests
                            Assert.Equal(otro Is boton, paneles(otro).Visible)
                            Assert.Equal(If(otro Is boton, ModConstantes.COLOR_AZUL_TELSAREX, Drawing.Color.White), otro.BackColor)
                        Next
+                   Next
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The Bluetooth and MQTT panels are dragged by a press on their titles; the pointer only
+    ''' passing over a title starts no drag. (Under Mono the drag, user32's ReleaseCapture and
+    ''' SendMessage, throws, so a drag started by the move fails this test.)
+    ''' </summary>
+    <Fact>
+    Public Sub ThePointerPassingOverAPanelTitleStartsNoDrag()
+        Dim mover = GetType(Control).GetMethod("OnMouseMove", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Ui.Run(Sub()
+                   For Each titulo As Control In {Ui.Main.pnlTituloGrid, Ui.Main.lblTituloMqtt}
+                       mover.Invoke(titulo, {New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0)})
                    Next
                End Sub)
     End Sub
