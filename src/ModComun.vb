@@ -112,8 +112,7 @@ Module ModComun
     ''' </summary>
     Public Sub Mi_Sleep(MiliSegundosIn As Integer)
         Try
-            Dim Hora_inicial = Now
-            Dim Hora_deseada = Hora_inicial.AddMilliseconds(MiliSegundosIn)
+            Dim Hora_deseada = Now.AddMilliseconds(MiliSegundosIn)
             Do Until Now >= Hora_deseada
                 Try : Application.DoEvents() : Catch ex As System.Exception : End Try
             Loop

@@ -571,11 +571,7 @@ Partial Public Class frmMain
                 mTop += mControl.Top
             Loop
 
-            Dim pos As New WinAPI.POINT_API
-            pos.X = mLeft
-            pos.Y = mTop
-
-            WinAPI.SetCursorPos(pos.X, pos.Y)
+            WinAPI.SetCursorPos(mLeft, mTop)
         Catch ex As Exception
 
         End Try

@@ -567,17 +567,19 @@ Partial Public Class frmMain
                 End If
 
                 Dim ipAddress As System.Net.IPAddress = Nothing
+                ' The address is checked, used and saved with points for commas.
+                Dim direccion As String = txtDireccionPasarelaGRPS.Text.Replace(",", ".")
 
                 ' The address must parse before any client is created. On failure nothing is
                 ' saved, but the key generated above is kept.
-                If Not System.Net.IPAddress.TryParse(txtDireccionPasarelaGRPS.Text.Replace(",", "."), ipAddress) Then
+                If Not System.Net.IPAddress.TryParse(direccion, ipAddress) Then
                     MsgBoxOni(mvarCadenaTraduccion(688), MsgBoxStyle.Information, , mvarCadenaTraduccion(689))
                     Exit Sub
                 End If
 
                 '=======================================
 
-                ClienteGPRS = New clsCliente(txtDireccionPasarelaGRPS.Text.Replace(",", "."), CInt(nudServerPort.Value))
+                ClienteGPRS = New clsCliente(direccion, CInt(nudServerPort.Value))
 
                 ' The form is repainted before connecting so the wait cursor shows while Conectar
                 ' runs on the UI thread.
@@ -590,7 +592,7 @@ Partial Public Class frmMain
                 Cursor = Cursors.Default
 
                 ' Address and port are saved whether or not the connection succeeds.
-                MySettings.ConexionGPRS_IP = txtDireccionPasarelaGRPS.Text.Replace(",", ".")
+                MySettings.ConexionGPRS_IP = direccion
                 MySettings.ConexionGPRS_Puerto = nudServerPort.Value
                 MySettings.Save()
 

@@ -39,18 +39,20 @@ Partial Public Class frmMain
                     Exit Sub
                 End If
                 Dim direccionIp As IPAddress = Nothing
-                If Not IPAddress.TryParse(txtConIpIP.Text.Replace(",", "."), direccionIp) Then
+                ' The address is checked, used and saved with points for commas.
+                Dim direccion As String = txtConIpIP.Text.Replace(",", ".")
+                If Not IPAddress.TryParse(direccion, direccionIp) Then
                     MsgBoxOni(mvarCadenaTraduccion(688), MsgBoxStyle.Information, MsgBoxStyle.OkCancel, mvarCadenaTraduccion(689))
                     Exit Sub
                 End If
-                ClienteIP = New clsCliente(txtConIpIP.Text.Replace(",", "."), CInt(nudConIpPuerto.Value))
+                ClienteIP = New clsCliente(direccion, CInt(nudConIpPuerto.Value))
 
                 Me.Cursor = Cursors.WaitCursor
                 Me.Refresh()
                 ClienteIP.Conectar()
                 Me.Cursor = Cursors.Default
 
-                MySettings.ConexionIP_IP = txtConIpIP.Text.Replace(",", ".")
+                MySettings.ConexionIP_IP = direccion
                 MySettings.ConexionIP_Puerto = nudConIpPuerto.Value
                 MySettings.Save()
                 If ClienteIP.EstoyConectadoServidoTCPIP Then
