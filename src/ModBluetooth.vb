@@ -515,7 +515,7 @@ Module ModBluetooth
         On Error GoTo salir_error
         Dim readTimeOut As DateTime
         EnviarTrama_esperarRespuesta_Conexion_BT = ""
-        Dim bytesReceived As Byte()
+        Dim bytesToSend As Byte()
         Dim EsperaParaLeer As Integer = 500
 
 
@@ -540,8 +540,8 @@ Module ModBluetooth
 
             EnviarTrama_esperarRespuesta_Conexion_BT = ""
             mvarLastTramaRecibida = ""
-            bytesReceived = System.Text.Encoding.ASCII.GetBytes(TramaStr & FinalTrama)
-            frmMain.comActivo.Write(bytesReceived, 0, bytesReceived.Length)
+            bytesToSend = System.Text.Encoding.ASCII.GetBytes(TramaStr & FinalTrama)
+            frmMain.comActivo.Write(bytesToSend, 0, bytesToSend.Length)
             readTimeOut = Now.AddMilliseconds(Timeout)
             While Now <= readTimeOut
                 My.Application.DoEvents()

@@ -383,7 +383,7 @@ Module ModComunicaciones
         If mvarConectadoxRADIO Then
             MAX_RETARDO_COMUNICACIONES = frmMain.nudMainRadioTimeOut.Value * 1000
         End If
-        Dim timeOu As Date
+        Dim readTimeOut As Date
         Dim esTramaWho As Boolean = False
         Dim textTrama As String = Encoding.ASCII.GetString(TramaIn)
         ' Any frame containing "@WHO" counts as a WHO exchange. Replies are searched for "#WHO"
@@ -408,7 +408,7 @@ Module ModComunicaciones
             'vaciamos la respuesta anterior
             datoLeido = Nothing
             If EnviarTramaXserial(TramaIn) Then
-                timeOu = Now.AddMilliseconds(MAX_RETARDO_COMUNICACIONES)
+                readTimeOut = Now.AddMilliseconds(MAX_RETARDO_COMUNICACIONES)
                 Do
                     ' DoEvents lets queued UI events run during this busy wait, so other handlers
                     ' can run in the middle of an exchange.
@@ -417,9 +417,9 @@ Module ModComunicaciones
                     ' first timeout resends and the second jumps to the timeout exit. For values
                     ' of 1 or more, the For loop only ends normally through Exit For on a verified
                     ' reply.
-                    If Now > timeOu Then
+                    If Now > readTimeOut Then
                         iRe += 1
-                        timeOu = Now.AddMilliseconds(MAX_RETARDO_COMUNICACIONES)
+                        readTimeOut = Now.AddMilliseconds(MAX_RETARDO_COMUNICACIONES)
                         mvarProcesoConexionError = True
                         If iRe >= MAX_REINTENTOS Then
                             GoTo NoRespuestaNiError_Comunicaciones 'Hemos llegado al maximo
@@ -498,7 +498,7 @@ Module ModComunicaciones
                                 End If
                                 ' Each verified frame restarts the timeout, so the limit applies
                                 ' to the gap between frames, not to the whole transfer.
-                                timeOu = Now.AddMilliseconds(MAX_RETARDO_COMUNICACIONES)
+                                readTimeOut = Now.AddMilliseconds(MAX_RETARDO_COMUNICACIONES)
                             End If
                         End If
                     End If
@@ -591,7 +591,7 @@ NoRespuestaNiError_Comunicaciones_ComOcupado:
         If mvarConectadoxRADIO Then
             MAX_RETARDO_COMUNICACIONES = frmMain.nudMainRadioTimeOut.Value * 1000
         End If
-        Dim timeOu As Date
+        Dim readTimeOut As Date
         Dim esTramaWho As Boolean = False
         Dim textTrama As String = Encoding.ASCII.GetString(TramaIn)
         Dim PosWHO = InStr(textTrama, "@WHO")
@@ -611,12 +611,12 @@ NoRespuestaNiError_Comunicaciones_ComOcupado:
             'vaciamos la respuesta anterior
             datoLeido = Nothing
             If EnviarTramaXserial(TramaIn) Then
-                timeOu = Now.AddMilliseconds(MAX_RETARDO_COMUNICACIONES)
+                readTimeOut = Now.AddMilliseconds(MAX_RETARDO_COMUNICACIONES)
                 Do
                     Application.DoEvents()
-                    If Now > timeOu Then
+                    If Now > readTimeOut Then
                         iRe += 1
-                        timeOu = Now.AddMilliseconds(MAX_RETARDO_COMUNICACIONES)
+                        readTimeOut = Now.AddMilliseconds(MAX_RETARDO_COMUNICACIONES)
                         mvarProcesoConexionError = True
                         If iRe >= MAX_REINTENTOS Then
                             GoTo NoRespuestaNiError_Comunicaciones 'Hemos llegado al maximo
@@ -1286,7 +1286,7 @@ LabelNoNanobtNiB360:
         datoLeido = Nothing
         For iEnv = 0 To NUM_MAX_REINTENTOS - 1
             If EnviarTramaXserial(TramaIn) Then
-                Dim timeOu As Date = Now.AddMilliseconds(MAX_RETARDO_COMUNICACIONES)
+                Dim readTimeOut As Date = Now.AddMilliseconds(MAX_RETARDO_COMUNICACIONES)
                 If NUM_MAX_REINTENTOS > 1 Then
                     frmMain.lblOtrosDispositivos.Text = mvarCadenaTraduccion(747) & "  (" & iEnv + 1 & "/" & NUM_MAX_REINTENTOS & ")"
                     frmMain.lblOtrosDispositivos.Refresh()
@@ -1296,7 +1296,7 @@ LabelNoNanobtNiB360:
                 End If
                 Do
                     Application.DoEvents()
-                    If Now > timeOu Then
+                    If Now > readTimeOut Then
                         If iEnv <> NUM_MAX_REINTENTOS - 1 Then
                             ' A timeout resends without clearing datoLeido, so bytes from earlier
                             ' tries still count toward the match.

@@ -74,58 +74,58 @@ Module ModControles
                 ctrlActual = frmMain.Controls.Find(nombreControl, True)(0)
                 If Not ctrlActual.Name = "" Then
                     If TypeOf (ctrlActual) Is CheckBox Then
-                        Dim ctrlCOM_CUSTOMCB = DirectCast(ctrlActual, CheckBox)
-                        TextoOut = TextoOut & ctrlCOM_CUSTOMCB.Name.ToString & "}#{" & ctrlCOM_CUSTOMCB.Checked.ToString & Constants.vbNewLine
+                        Dim ctrlTipado = DirectCast(ctrlActual, CheckBox)
+                        TextoOut = TextoOut & ctrlTipado.Name.ToString & "}#{" & ctrlTipado.Checked.ToString & Constants.vbNewLine
                     ElseIf TypeOf (ctrlActual) Is TextBox Then
-                        Dim ctrlCOM_CUSTOMCB = DirectCast(ctrlActual, TextBox)
+                        Dim ctrlTipado = DirectCast(ctrlActual, TextBox)
                         ' Numeric text is saved with "." as the decimal separator, so the file
                         ' reads the same under any culture.
-                        TextoOut = TextoOut & ctrlCOM_CUSTOMCB.Name.ToString & "}#{" & IIf(IsNumeric(ctrlCOM_CUSTOMCB.Text), ctrlCOM_CUSTOMCB.Text.ToString.Replace(",", "."), ctrlCOM_CUSTOMCB.Text) & Constants.vbNewLine
+                        TextoOut = TextoOut & ctrlTipado.Name.ToString & "}#{" & IIf(IsNumeric(ctrlTipado.Text), ctrlTipado.Text.ToString.Replace(",", "."), ctrlTipado.Text) & Constants.vbNewLine
                     ElseIf TypeOf (ctrlActual) Is MaskedTextBox Then
-                        Dim ctrlCOM_CUSTOMCB = DirectCast(ctrlActual, MaskedTextBox)
-                        TextoOut = TextoOut & ctrlCOM_CUSTOMCB.Name.ToString & "}#{" & ctrlCOM_CUSTOMCB.Text.ToString & Constants.vbNewLine
+                        Dim ctrlTipado = DirectCast(ctrlActual, MaskedTextBox)
+                        TextoOut = TextoOut & ctrlTipado.Name.ToString & "}#{" & ctrlTipado.Text.ToString & Constants.vbNewLine
                     ElseIf TypeOf (ctrlActual) Is ComboBox Then
-                        Dim ctrlCOM_CUSTOMCB = DirectCast(ctrlActual, ComboBox)
+                        Dim ctrlTipado = DirectCast(ctrlActual, ComboBox)
                         ' Combo boxes save the selected index, not the text. -1 means nothing was
                         ' selected.
-                        TextoOut = TextoOut & ctrlCOM_CUSTOMCB.Name.ToString & "}#{" & ctrlCOM_CUSTOMCB.SelectedIndex & Constants.vbNewLine
+                        TextoOut = TextoOut & ctrlTipado.Name.ToString & "}#{" & ctrlTipado.SelectedIndex & Constants.vbNewLine
                     ElseIf TypeOf (ctrlActual) Is RadioButton Then
-                        Dim ctrlCOM_CUSTOMCB = DirectCast(ctrlActual, RadioButton)
-                        TextoOut = TextoOut & ctrlCOM_CUSTOMCB.Name.ToString & "}#{" & ctrlCOM_CUSTOMCB.Checked.ToString & Constants.vbNewLine
+                        Dim ctrlTipado = DirectCast(ctrlActual, RadioButton)
+                        TextoOut = TextoOut & ctrlTipado.Name.ToString & "}#{" & ctrlTipado.Checked.ToString & Constants.vbNewLine
                     ElseIf TypeOf (ctrlActual) Is Windows.Forms.NumericUpDown Then
-                        Dim ctrlCOM_CUSTOMCB = DirectCast(ctrlActual, Windows.Forms.NumericUpDown)
-                        TextoOut = TextoOut & ctrlCOM_CUSTOMCB.Name.ToString & "}#{" & ctrlCOM_CUSTOMCB.Text.ToString.Replace(",", ".") & Constants.vbNewLine
+                        Dim ctrlTipado = DirectCast(ctrlActual, Windows.Forms.NumericUpDown)
+                        TextoOut = TextoOut & ctrlTipado.Name.ToString & "}#{" & ctrlTipado.Text.ToString.Replace(",", ".") & Constants.vbNewLine
                     ElseIf TypeOf (ctrlActual) Is Syncfusion.Windows.Forms.Tools.TextBoxExt Then
-                        Dim ctrlCOM_CUSTOMCB = DirectCast(ctrlActual, Syncfusion.Windows.Forms.Tools.TextBoxExt)
-                        TextoOut = TextoOut & ctrlCOM_CUSTOMCB.Name.ToString & "}#{" & IIf(IsNumeric(ctrlCOM_CUSTOMCB.Text), ctrlCOM_CUSTOMCB.Text.ToString.Replace(",", "."), ctrlCOM_CUSTOMCB.Text) & Constants.vbNewLine
+                        Dim ctrlTipado = DirectCast(ctrlActual, Syncfusion.Windows.Forms.Tools.TextBoxExt)
+                        TextoOut = TextoOut & ctrlTipado.Name.ToString & "}#{" & IIf(IsNumeric(ctrlTipado.Text), ctrlTipado.Text.ToString.Replace(",", "."), ctrlTipado.Text) & Constants.vbNewLine
                     ElseIf TypeOf (ctrlActual) Is Syncfusion.Windows.Forms.Tools.NumericUpDownExt Then
-                        Dim ctrlCOM_CUSTOMCB = DirectCast(ctrlActual, Syncfusion.Windows.Forms.Tools.NumericUpDownExt)
-                        TextoOut = TextoOut & ctrlCOM_CUSTOMCB.Name.ToString & "}#{" & ctrlCOM_CUSTOMCB.Value.ToString.Replace(",", ".") & Constants.vbNewLine
+                        Dim ctrlTipado = DirectCast(ctrlActual, Syncfusion.Windows.Forms.Tools.NumericUpDownExt)
+                        TextoOut = TextoOut & ctrlTipado.Name.ToString & "}#{" & ctrlTipado.Value.ToString.Replace(",", ".") & Constants.vbNewLine
                     ElseIf TypeOf (ctrlActual) Is Syncfusion.WinForms.Input.SfNumericTextBox Then
-                        Dim ctrlCOM_CUSTOMCB = DirectCast(ctrlActual, Syncfusion.WinForms.Input.SfNumericTextBox)
-                        TextoOut = TextoOut & ctrlCOM_CUSTOMCB.Name.ToString & "}#{" & ctrlCOM_CUSTOMCB.Value.ToString.Replace(",", ".") & Constants.vbNewLine
+                        Dim ctrlTipado = DirectCast(ctrlActual, Syncfusion.WinForms.Input.SfNumericTextBox)
+                        TextoOut = TextoOut & ctrlTipado.Name.ToString & "}#{" & ctrlTipado.Value.ToString.Replace(",", ".") & Constants.vbNewLine
                     ElseIf TypeOf (ctrlActual) Is Syncfusion.WinForms.ListView.SfComboBox Then
-                        Dim ctrlCOM_CUSTOMCB = DirectCast(ctrlActual, Syncfusion.WinForms.ListView.SfComboBox)
-                        Dim indice As Integer = ctrlCOM_CUSTOMCB.SelectedIndex
-                        TextoOut = TextoOut & ctrlCOM_CUSTOMCB.Name.ToString & "}#{" & indice & Constants.vbNewLine
-                        TryCast(ctrlCOM_CUSTOMCB.Style.ReadOnlyEditorStyle, Syncfusion.WinForms.ListView.Styles.ComboBoxEditorStyleInfo).ForeColor = Color.Black
+                        Dim ctrlTipado = DirectCast(ctrlActual, Syncfusion.WinForms.ListView.SfComboBox)
+                        Dim indice As Integer = ctrlTipado.SelectedIndex
+                        TextoOut = TextoOut & ctrlTipado.Name.ToString & "}#{" & indice & Constants.vbNewLine
+                        TryCast(ctrlTipado.Style.ReadOnlyEditorStyle, Syncfusion.WinForms.ListView.Styles.ComboBoxEditorStyleInfo).ForeColor = Color.Black
                     ElseIf TypeOf (ctrlActual) Is Syncfusion.WinForms.Input.SfDateTimeEdit Then
-                        Dim ctrlCOM_CUSTOMCB = DirectCast(ctrlActual, Syncfusion.WinForms.Input.SfDateTimeEdit)
-                        If ctrlCOM_CUSTOMCB.DateTimePattern = Syncfusion.WinForms.Input.Enums.DateTimePattern.Custom Then
-                            Dim dia As String = ctrlCOM_CUSTOMCB.Value.Value.Day
-                            Dim mes As String = ctrlCOM_CUSTOMCB.Value.Value.Month
+                        Dim ctrlTipado = DirectCast(ctrlActual, Syncfusion.WinForms.Input.SfDateTimeEdit)
+                        If ctrlTipado.DateTimePattern = Syncfusion.WinForms.Input.Enums.DateTimePattern.Custom Then
+                            Dim dia As String = ctrlTipado.Value.Value.Day
+                            Dim mes As String = ctrlTipado.Value.Value.Month
                             ' The year is stored as two digits counted from 2000, so 5 March 2024
                             ' becomes "050324".
-                            Dim ano As String = ctrlCOM_CUSTOMCB.Value.Value.Year - 2000
-                            TextoOut = TextoOut & ctrlCOM_CUSTOMCB.Name.ToString & "}#{" & dia.PadLeft(2, "0") & mes.PadLeft(2, "0") & ano.PadLeft(2, "0") & Constants.vbNewLine
-                            ctrlCOM_CUSTOMCB.Style.ForeColor = Color.Black
+                            Dim ano As String = ctrlTipado.Value.Value.Year - 2000
+                            TextoOut = TextoOut & ctrlTipado.Name.ToString & "}#{" & dia.PadLeft(2, "0") & mes.PadLeft(2, "0") & ano.PadLeft(2, "0") & Constants.vbNewLine
+                            ctrlTipado.Style.ForeColor = Color.Black
                         Else
                             ' Without the custom pattern only day and month are stored, for
                             ' example "0503".
-                            Dim dia As String = ctrlCOM_CUSTOMCB.Value.Value.Day
-                            Dim mes As String = ctrlCOM_CUSTOMCB.Value.Value.Month
-                            TextoOut = TextoOut & ctrlCOM_CUSTOMCB.Name.ToString & "}#{" & dia.PadLeft(2, "0") & mes.PadLeft(2, "0") & Constants.vbNewLine
-                            ctrlCOM_CUSTOMCB.Style.ForeColor = Color.Black
+                            Dim dia As String = ctrlTipado.Value.Value.Day
+                            Dim mes As String = ctrlTipado.Value.Value.Month
+                            TextoOut = TextoOut & ctrlTipado.Name.ToString & "}#{" & dia.PadLeft(2, "0") & mes.PadLeft(2, "0") & Constants.vbNewLine
+                            ctrlTipado.Style.ForeColor = Color.Black
                         End If
                     End If
                     ' Once saved, the control is no longer shown as changed: black text, or blue
@@ -934,28 +934,28 @@ _Err:
                         fIOT.rbtnIoT_Auto.Checked = True
                     End If
 
-                    Dim mvarT1_1_2 As Integer = datos(Posicion + 1)       'incremento 1 byte
-                    Dim mvarT1_2_1 As Integer = datos(Posicion + 2)     'incremento 1 byte
-                    Dim mvarT1_2_2 As Integer = datos(Posicion + 3)    'incremento 1 byte
+                    Dim mvarTiempoPag_eMTC As Integer = datos(Posicion + 1)       'incremento 1 byte
+                    Dim mvarTiempoPag_IOT As Integer = datos(Posicion + 2)     'incremento 1 byte
+                    Dim mvarTiempoDRX As Integer = datos(Posicion + 3)    'incremento 1 byte
 
                     ' 255 maps to combo index 0, and any other code to code + 1, the inverse of
                     ' the write side. Code 3 selects index 4.
-                    If mvarT1_1_2 = 255 Then
+                    If mvarTiempoPag_eMTC = 255 Then
                         fIOT.cmbIOTtiempoPag_eMTC.SelectedIndex = 0
                     Else
-                        fIOT.cmbIOTtiempoPag_eMTC.SelectedIndex = mvarT1_1_2 + 1
+                        fIOT.cmbIOTtiempoPag_eMTC.SelectedIndex = mvarTiempoPag_eMTC + 1
                     End If
 
-                    If mvarT1_2_1 = 255 Then
+                    If mvarTiempoPag_IOT = 255 Then
                         fIOT.cmbIOTtiempoPag_IOT.SelectedIndex = 0
                     Else
-                        fIOT.cmbIOTtiempoPag_IOT.SelectedIndex = mvarT1_2_1 + 1
+                        fIOT.cmbIOTtiempoPag_IOT.SelectedIndex = mvarTiempoPag_IOT + 1
                     End If
 
-                    If mvarT1_2_2 = 255 Then
+                    If mvarTiempoDRX = 255 Then
                         fIOT.cmbIOTtiempoDRX.SelectedIndex = 0
                     Else
-                        fIOT.cmbIOTtiempoDRX.SelectedIndex = mvarT1_2_2 + 1
+                        fIOT.cmbIOTtiempoDRX.SelectedIndex = mvarTiempoDRX + 1
                     End If
 
                     ' Bytes 4 to 18 hold the MQTT id and byte 19 the SSL flag, 20 bytes in all.
@@ -1123,22 +1123,22 @@ _Err:
                     estadoIntermedioVALOR_CONTROL = ctrlRBTN.Checked
 
                 ElseIf TypeOf Ctrl Is Syncfusion.WinForms.Input.SfDateTimeEdit Then
-                    Dim ctrlRBTN = DirectCast(frmMain.Controls.Find(Ctrl.Name, True)(0), Syncfusion.WinForms.Input.SfDateTimeEdit)
-                    estadoIntermedio = ctrlRBTN.Value.Value.Day.ToString.PadLeft(2, "0") & ctrlRBTN.Value.Value.Month.ToString.PadLeft(2, "0")
+                    Dim ctrlFecha = DirectCast(frmMain.Controls.Find(Ctrl.Name, True)(0), Syncfusion.WinForms.Input.SfDateTimeEdit)
+                    estadoIntermedio = ctrlFecha.Value.Value.Day.ToString.PadLeft(2, "0") & ctrlFecha.Value.Value.Month.ToString.PadLeft(2, "0")
 
                     ' "0000" means no date and loads as 1 January of the current year. The value
                     ' is ddMM, so "0503" is 5 March.
                     If Valor_Control = "0000" Then
                         Valor_Control = "0101"
                     End If
-                    ctrlRBTN.Value = New Date(Now.Year, CInt(Valor_Control.Substring(2, 2)), CInt(Valor_Control.Substring(0, 2)))
+                    ctrlFecha.Value = New Date(Now.Year, CInt(Valor_Control.Substring(2, 2)), CInt(Valor_Control.Substring(0, 2)))
 
                     Dim mvarResultado As String = ""
-                    estadoIntermedioVALOR_CONTROL = ctrlRBTN.Value.Value.Day.ToString.PadLeft(2, "0") & ctrlRBTN.Value.Value.Month.ToString.PadLeft(2, "0")
+                    estadoIntermedioVALOR_CONTROL = ctrlFecha.Value.Value.Day.ToString.PadLeft(2, "0") & ctrlFecha.Value.Value.Month.ToString.PadLeft(2, "0")
                     If mvarPermitirCambioDeColorControles AndAlso Not estadoIntermedio = estadoIntermedioVALOR_CONTROL Then
-                        ctrlRBTN.Style.ForeColor = Color.Red
+                        ctrlFecha.Style.ForeColor = Color.Red
                     Else
-                        ctrlRBTN.Style.ForeColor = Color.Black
+                        ctrlFecha.Style.ForeColor = Color.Black
                     End If
 
                 End If
@@ -1310,9 +1310,9 @@ _Err:
                             estadoIntermedioVALOR_CONTROL = ctrlRBTN.Checked
 
                         ElseIf TypeOf (ctrlActual) Is Syncfusion.WinForms.Input.SfDateTimeEdit Then
-                            Dim ctrlRBTN = DirectCast(frmMain.Controls.Find(ctrlActual.Name, True)(0), Syncfusion.WinForms.Input.SfDateTimeEdit)
-                            If ctrlRBTN.DateTimePattern = Syncfusion.WinForms.Input.Enums.DateTimePattern.Custom Then
-                                estadoIntermedio = ctrlRBTN.Value.Value.Day.ToString.PadLeft(2, "0") & ctrlRBTN.Value.Value.Month.ToString.PadLeft(2, "0") & (ctrlRBTN.Value.Value.Year - 2000).ToString.PadLeft(2, "0")
+                            Dim ctrlFecha = DirectCast(frmMain.Controls.Find(ctrlActual.Name, True)(0), Syncfusion.WinForms.Input.SfDateTimeEdit)
+                            If ctrlFecha.DateTimePattern = Syncfusion.WinForms.Input.Enums.DateTimePattern.Custom Then
+                                estadoIntermedio = ctrlFecha.Value.Value.Day.ToString.PadLeft(2, "0") & ctrlFecha.Value.Value.Month.ToString.PadLeft(2, "0") & (ctrlFecha.Value.Value.Year - 2000).ToString.PadLeft(2, "0")
 
                                 ' With the custom pattern the value is ddMMyy, with the year
                                 ' counted from 2000. "050324" loads as 5 March 2024. "000000"
@@ -1320,25 +1320,25 @@ _Err:
                                 If valorControl = "000000" Then
                                     valorControl = "010101"
                                 End If
-                                ctrlRBTN.Value = New Date((CDbl(valorControl.Substring(4, 2)) + 2000), CInt(valorControl.Substring(2, 2)), CInt(valorControl.Substring(0, 2)))
-                                estadoIntermedioVALOR_CONTROL = ctrlRBTN.Value.Value.Day.ToString.PadLeft(2, "0") & ctrlRBTN.Value.Value.Month.ToString.PadLeft(2, "0") & (ctrlRBTN.Value.Value.Year - 2000).ToString.PadLeft(2, "0")
+                                ctrlFecha.Value = New Date((CDbl(valorControl.Substring(4, 2)) + 2000), CInt(valorControl.Substring(2, 2)), CInt(valorControl.Substring(0, 2)))
+                                estadoIntermedioVALOR_CONTROL = ctrlFecha.Value.Value.Day.ToString.PadLeft(2, "0") & ctrlFecha.Value.Value.Month.ToString.PadLeft(2, "0") & (ctrlFecha.Value.Value.Year - 2000).ToString.PadLeft(2, "0")
                             Else
-                                estadoIntermedio = ctrlRBTN.Value.Value.Day.ToString.PadLeft(2, "0") & ctrlRBTN.Value.Value.Month.ToString.PadLeft(2, "0")
+                                estadoIntermedio = ctrlFecha.Value.Value.Day.ToString.PadLeft(2, "0") & ctrlFecha.Value.Value.Month.ToString.PadLeft(2, "0")
 
                                 ' Without the custom pattern only ddMM is stored, and the current
                                 ' year is used.
                                 If valorControl = "0000" Then
                                     valorControl = "0101"
                                 End If
-                                ctrlRBTN.Value = New Date(Now.Year, CInt(valorControl.Substring(2, 2)), CInt(valorControl.Substring(0, 2)))
-                                estadoIntermedioVALOR_CONTROL = ctrlRBTN.Value.Value.Day.ToString.PadLeft(2, "0") & ctrlRBTN.Value.Value.Month.ToString.PadLeft(2, "0")
+                                ctrlFecha.Value = New Date(Now.Year, CInt(valorControl.Substring(2, 2)), CInt(valorControl.Substring(0, 2)))
+                                estadoIntermedioVALOR_CONTROL = ctrlFecha.Value.Value.Day.ToString.PadLeft(2, "0") & ctrlFecha.Value.Value.Month.ToString.PadLeft(2, "0")
 
                             End If
                             Dim mvarResultado As String = ""
                             If mvarPermitirCambioDeColorControles AndAlso Not estadoIntermedio = estadoIntermedioVALOR_CONTROL Then
-                                ctrlRBTN.Style.ForeColor = Color.Red
+                                ctrlFecha.Style.ForeColor = Color.Red
                             Else
-                                ctrlRBTN.Style.ForeColor = Color.Black
+                                ctrlFecha.Style.ForeColor = Color.Black
                             End If
                         End If
 

@@ -11,7 +11,7 @@ Public Class frmConsola
         SendMessage(Handle, &H112&, &HF012&, 0)
     End Sub
 
-    Private Sub frmPrincipal_ResizeEnd(sender As Object, e As EventArgs) Handles Me.ResizeEnd
+    Private Sub frmConsola_ResizeEnd(sender As Object, e As EventArgs) Handles Me.ResizeEnd
         Refresh()
     End Sub
     Private Sub BtnCerrar_Click(sender As Object, e As EventArgs) Handles btnCerrar2.Click

@@ -338,24 +338,24 @@ Partial Public Class frmMain
     End Sub
     Private Sub tmrConexionMQTT_Tick(sender As Object, e As EventArgs) Handles tmrConexionMQTT.Tick
         Try
-            Dim pp() As String = Split(lblMQTT_TimeOut.Text, ":")
-            Dim phora As String
-            If pp.Length = 1 Then
-                If IsNumeric(pp(0)) Then
-                    If CDbl(pp(0)) > 0 Then
-                        phora = (CDbl(pp(0)) - 1).ToString.PadLeft(2, "0"c) & ":59"
-                        lblMQTT_TimeOut.Text = phora
+            Dim partes() As String = Split(lblMQTT_TimeOut.Text, ":")
+            Dim tiempo As String
+            If partes.Length = 1 Then
+                If IsNumeric(partes(0)) Then
+                    If CDbl(partes(0)) > 0 Then
+                        tiempo = (CDbl(partes(0)) - 1).ToString.PadLeft(2, "0"c) & ":59"
+                        lblMQTT_TimeOut.Text = tiempo
                     End If
                 End If
             Else
-                If CDbl(pp(1)) > 0 Then
-                    phora = pp(0) & ":" & (CDbl(pp(1)) - 1).ToString.PadLeft(2, "0"c)
-                ElseIf CDbl(pp(0)) = 0 And CDbl(pp(1)) = 0 Then
-                    phora = "00:00"
+                If CDbl(partes(1)) > 0 Then
+                    tiempo = partes(0) & ":" & (CDbl(partes(1)) - 1).ToString.PadLeft(2, "0"c)
+                ElseIf CDbl(partes(0)) = 0 And CDbl(partes(1)) = 0 Then
+                    tiempo = "00:00"
                 Else
-                    phora = (CDbl(pp(0)) - 1).ToString.PadLeft(2, "0"c) & ":59"
+                    tiempo = (CDbl(partes(0)) - 1).ToString.PadLeft(2, "0"c) & ":59"
                 End If
-                lblMQTT_TimeOut.Text = phora
+                lblMQTT_TimeOut.Text = tiempo
             End If
         Catch ex As Exception
         End Try

@@ -115,7 +115,7 @@ Public Class frmMsgbox
         SendMessage(Me.Handle, &H112, &HF012, 0)
     End Sub
 
-    Private Sub frmPrincipal_ResizeEnd(sender As Object, e As EventArgs) Handles Me.ResizeEnd
+    Private Sub frmMsgbox_ResizeEnd(sender As Object, e As EventArgs) Handles Me.ResizeEnd
         Me.Refresh()
     End Sub
 
