@@ -178,7 +178,7 @@ Module ModBluetooth
                     .btnBTRefrescar.Enabled = True
 
                     'DESCONEXION BALIZA BLUETOOTH
-                ElseIf parteProceso = 3 Then
+                ElseIf parteProceso = BluetoothStatus.DesconectarTodo Then
                     .btnBTConectarMain.Enabled = False
                     f_EscribirLog(UCase(mvarCadenaTraduccion(705) & "..."))
 

@@ -269,7 +269,7 @@ Module ModControles
         dblTotal = dblTotal / intTotalDatos
 
         Select Case mvarPosicionIniTrama
-            Case 0
+            Case DIRECCION_MEMORIA_NOMBRE_BALIZA
                 ' An all-255 block at position 0 is reported with message 541 and leaves every
                 ' control as it was. False tells the caller nothing was loaded.
                 If dblTotal = 255 Then
@@ -328,7 +328,7 @@ Module ModControles
                     fConfiguracion.txtGsmPass.Text = BytesToString(datos, posicion, 16) '16 
                 End If
 
-            Case 179 ' => 60 + 119
+            Case DIRECCION_MEMORIA_GPS_DESVIO_HORARIO_HORAS ' => 60 + 119
                 posicion = -1
                 posicion += 1
                 ' The hour byte carries an offset of 12, so 9 means -03 and 14 means +02. Minutes
@@ -348,8 +348,8 @@ Module ModControles
                 posicion += 1
                 fConfiguracion.nudGpsHorarioVeranoMesFin.Value = Verificar_Limites_Control(datos(posicion), fConfiguracion.nudGpsHorarioVeranoMesFin) '4
 
-            Case If(datos.Length < LONGITUD_MAX_NOTA, 233, -1)
-                ' Only the five-byte check of the full read: the whole note goes to the second Case 233.
+            Case If(datos.Length < LONGITUD_MAX_NOTA, DIRECCION_MEMORIA_NOTA, -1)
+                ' Only the five-byte check of the full read: the whole note goes to the second Case DIRECCION_MEMORIA_NOTA.
                 ' Five 255 bytes at the start are the "no note" marker written by
                 ' MontarTramaEscrituraDispositivo_NOTA. Any other content counts as a note. Either
                 ' way the note is flagged as read.
@@ -362,7 +362,7 @@ Module ModControles
                 End If
                 fConfiguracion.mvarConfiguracionNotaLeida = True
 
-            Case 1502
+            Case DIRECCION_MEMORIA_NS_DESTELLADOR_PERMANENTE
                 posicion = -1
                 posicion += 1
                 ' Three bytes high first, then two single bytes. The bytes 0, 1, 2, 5, 23 show as
@@ -374,18 +374,18 @@ Module ModControles
                 fConfiguracion.lblInfoNsDestellador.Text = fConfiguracion.lblInfoNsDestellador.Text & datos(posicion)
 
 
-            Case 233
+            Case DIRECCION_MEMORIA_NOTA
                 If datos(0) = 255 And datos(1) = 255 And datos(2) = 255 And datos(3) = 255 And datos(4) = 255 Then
                     fConfiguracion.mvarExisteNota = False
                     fConfiguracion.txtConfNota.Text = ""
                 Else
                     fConfiguracion.mvarExisteNota = True
                     posicion = 0
-                    fConfiguracion.txtConfNota.Text = BytesToString(datos, posicion, 100) '100
+                    fConfiguracion.txtConfNota.Text = BytesToString(datos, posicion, LONGITUD_MAX_NOTA)
                 End If
                 fConfiguracion.mvarConfiguracionNotaLeida = True
 
-            Case 65532
+            Case DIRECCION_MEMORIA_PERMANENTE_TIPO_BATERIA
                 ' One byte requested through SUBCOMANDO_LECTURA.TIPO_BATERIA. It is kept in
                 ' mvarTipoBateriaHw rather than shown in a control.
                 mvarTipoBateriaHw = datos(0)
@@ -808,7 +808,7 @@ _Err:
 
             Select Case mvarPosicionIniTrama
 
-                Case 383
+                Case DIRECCION_MEMORIA_RADIO_PIN
                     Posicion += 1
                     ' PIN in two bytes, high first: 0 and 1 give 1.
                     fRadio.txtRadioPIN.Text = datos(Posicion) * 256 + CInt(datos(Posicion + 1))
@@ -887,7 +887,7 @@ _Err:
 
             Posicion += 1
             Select Case mvarPosicionIniTrama
-                Case 610
+                Case DIRECCION_MEMORIA_IOT_HARDWARE
                     fIOT.cmbGsmHardwardPeriferico.SelectedIndex = Verificar_Limites_Control(datos(Posicion), fIOT.cmbGsmHardwardPeriferico)
                     Posicion += 1
                     fIOT.nudGsmON.Value = Verificar_Limites_Control(datos(Posicion), fIOT.nudGsmON)
@@ -898,26 +898,26 @@ _Err:
                     Posicion += 2
                     fIOT.txtGsmPUK.Text = BytesToUint32(datos, Posicion, 4)
 
-                Case 619
-                    fIOT.txtGsmAPN.Text = BytesToString(datos, Posicion, 48)
+                Case DIRECCION_MEMORIA_IOT_APN_LARGO
+                    fIOT.txtGsmAPN.Text = BytesToString(datos, Posicion, LEN_IOT_APN)
 
-                Case 687
-                    fIOT.txtGsmUsuarioGPRS.Text = BytesToString(datos, Posicion, 32)   'incremento 32
-                Case 739
-                    fIOT.txtGsmPassGPRS.Text = BytesToString(datos, Posicion, 32)   'incremento 32
-                Case 791
+                Case DIRECCION_MEMORIA_IOT_USUARIO_APN
+                    fIOT.txtGsmUsuarioGPRS.Text = BytesToString(datos, Posicion, LEN_IOT_APN_USUARIO)
+                Case DIRECCION_MEMORIA_IOT_PASS_APN
+                    fIOT.txtGsmPassGPRS.Text = BytesToString(datos, Posicion, LEN_IOT_APN_PASS)
+                Case DIRECCION_MEMORIA_AUTENTICACION
                     fIOT.cmbGsmAutenticarAPN.SelectedIndex = Verificar_Limites_Control(datos(Posicion), fIOT.cmbGsmAutenticarAPN)
 
-                Case 792
-                    fIOT.txtGsmServ_Direccion.Text = BytesToString(datos, Posicion, 64)   'incremento 64
-                Case 876
+                Case DIRECCION_MEMORIA_SERVER_MQTT_DIRECCION
+                    fIOT.txtGsmServ_Direccion.Text = BytesToString(datos, Posicion, LEN_IOT_SERVER_MQTT_DIRECCION)
+                Case DIRECCION_MEMORIA_SERVER_MQTT_PUERTO
                     fIOT.nudGsmServ_Puerto.Value = CInt(datos(Posicion) * 256) + CInt(datos(Posicion + 1))
                     Posicion += 2
-                    fIOT.txtGsmServ_Usuario.Text = BytesToString(datos, Posicion, 32)   'incremento 32
-                Case 930
-                    fIOT.txtGsmServ_Password.Text = BytesToString(datos, Posicion, 32)   'incremento 32
+                    fIOT.txtGsmServ_Usuario.Text = BytesToString(datos, Posicion, LEN_IOT_SERVER_MQTT_USUARIO)
+                Case DIRECCION_MEMORIA_SERVER_MQTT_PASS
+                    fIOT.txtGsmServ_Password.Text = BytesToString(datos, Posicion, LEN_IOT_SERVER_MQTT_PASS)
 
-                Case 982
+                Case DIRECCION_MEMORIA_SERVER_MQTT_RUTA_TOPIC
                     fIOT.txtGsmServ_RutaMQTT.Text = BytesToString(datos, Posicion, 28)   'incremento 28
 
                 ' Appends to the text the 982 case set, so the two parts of the path must arrive
@@ -925,7 +925,7 @@ _Err:
                 Case 1010
                     fIOT.txtGsmServ_RutaMQTT.Text = fIOT.txtGsmServ_RutaMQTT.Text & BytesToString(datos, Posicion, 100)   'incremento 100
 
-                Case 1130
+                Case DIRECCION_MEMORIA_IOT_ENABLE_DRX
                     ' Mode byte: 0 selects Off and 1 selects Auto. Any other value leaves both
                     ' radio buttons as they are.
                     If datos(Posicion) = 0 Then
@@ -1431,7 +1431,7 @@ _Err:
                 fConfiguracion.mvarExisteNota = True
             End If
             Revision_Size_Trama(mvarTexto, 99, 12)
-            TramaOut = MontarTrama_EscrituraDispositivo_General(1, 6, mvarTexto, 233)
+            TramaOut = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.NOTA_PRO, mvarTexto, DIRECCION_MEMORIA_NOTA)
             mvarListaTramasOUT.Add(ArrayCopy(TramaOut))
             Return mvarListaTramasOUT
 
@@ -1595,7 +1595,7 @@ _Err:
             ' request. Revision_Size_Trama warns otherwise, but the frame is still built and
             ' queued.
             Revision_Size_Trama(TramaOut, Posicion, 25)
-            TramaOut = MontarTrama_EscrituraDispositivo_General(1, 9, TramaOut, 0)
+            TramaOut = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONF_BASICA_NO_FINAL, TramaOut, DIRECCION_MEMORIA_NOMBRE_BALIZA)
             mvarListaTramasOUT.Add(ArrayCopy(TramaOut))
 
             ''Zona horaria y horario de verano (posicion 179)
@@ -1613,7 +1613,7 @@ _Err:
             Posicion += 1
             TramaOut(Posicion) = CByte(fConfiguracion.nudGpsHorarioVeranoMesFin.Value)
             Revision_Size_Trama(TramaOut, Posicion, 15)
-            TramaOut = MontarTrama_EscrituraDispositivo_General(1, 9, TramaOut, 179)
+            TramaOut = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONF_BASICA_NO_FINAL, TramaOut, DIRECCION_MEMORIA_GPS_DESVIO_HORARIO_HORAS)
             mvarListaTramasOUT.Add(ArrayCopy(TramaOut))
 
             ''IOT (posicion 610)
@@ -1646,7 +1646,7 @@ _Err:
             End If
             ' 9 bytes in total: hardware index, ON, OFF, PIN 2, PUK 4.
             Revision_Size_Trama(mvarDatos, Posicion, 81)
-            TramaOut = MontarTrama_EscrituraDispositivo_General(1, 9, mvarDatos, 610)
+            TramaOut = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONF_BASICA_NO_FINAL, mvarDatos, DIRECCION_MEMORIA_IOT_HARDWARE)
             mvarListaTramasOUT.Add(ArrayCopy(TramaOut))
 
             ''APN (posicion 619)
@@ -1662,7 +1662,7 @@ _Err:
                 Next
             End If
             Revision_Size_Trama(mvarDatos, Posicion, 83)
-            TramaOut = MontarTrama_EscrituraDispositivo_General(1, 9, mvarDatos, 619)
+            TramaOut = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONF_BASICA_NO_FINAL, mvarDatos, DIRECCION_MEMORIA_IOT_APN_LARGO)
             mvarListaTramasOUT.Add(ArrayCopy(TramaOut))
 
             ''Usuario GPRS (posicion 687)
@@ -1677,7 +1677,7 @@ _Err:
                 Next
             End If
             Revision_Size_Trama(mvarDatos, Posicion, 84)
-            TramaOut = MontarTrama_EscrituraDispositivo_General(1, 9, mvarDatos, 687)
+            TramaOut = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONF_BASICA_NO_FINAL, mvarDatos, DIRECCION_MEMORIA_IOT_USUARIO_APN)
             mvarListaTramasOUT.Add(ArrayCopy(TramaOut))
 
             ''Password GPRS (posicion 739)
@@ -1692,11 +1692,11 @@ _Err:
                 Next
             End If
             Revision_Size_Trama(mvarDatos, Posicion, 85)
-            TramaOut = MontarTrama_EscrituraDispositivo_General(1, 9, mvarDatos, 739)
+            TramaOut = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONF_BASICA_NO_FINAL, mvarDatos, DIRECCION_MEMORIA_IOT_PASS_APN)
             mvarListaTramasOUT.Add(ArrayCopy(TramaOut))
 
             ''Autenticacion APN (posicion 791)
-            TramaOut = MontarTrama_EscrituraDispositivo_General(1, 9, {CByte(fIOT.cmbGsmAutenticarAPN.SelectedIndex)}, 791)
+            TramaOut = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONF_BASICA_NO_FINAL, {CByte(fIOT.cmbGsmAutenticarAPN.SelectedIndex)}, DIRECCION_MEMORIA_AUTENTICACION)
             mvarListaTramasOUT.Add(ArrayCopy(TramaOut))
 
             ''Direccion del servidor (posicion 792)
@@ -1711,7 +1711,7 @@ _Err:
                 Next
             End If
             Revision_Size_Trama(mvarDatos, Posicion, 86)
-            TramaOut = MontarTrama_EscrituraDispositivo_General(1, 9, mvarDatos, 792)
+            TramaOut = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONF_BASICA_NO_FINAL, mvarDatos, DIRECCION_MEMORIA_SERVER_MQTT_DIRECCION)
             mvarListaTramasOUT.Add(ArrayCopy(TramaOut))
 
             ''Puerto y usuario del servidor (posicion 876)
@@ -1732,7 +1732,7 @@ _Err:
                 Next
             End If
             Revision_Size_Trama(mvarDatos, Posicion, 87)
-            TramaOut = MontarTrama_EscrituraDispositivo_General(1, 9, mvarDatos, 876)
+            TramaOut = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONF_BASICA_NO_FINAL, mvarDatos, DIRECCION_MEMORIA_SERVER_MQTT_PUERTO)
             mvarListaTramasOUT.Add(ArrayCopy(TramaOut))
 
             ''Password del servidor (posicion 930)
@@ -1747,7 +1747,7 @@ _Err:
                 Next
             End If
             Revision_Size_Trama(mvarDatos, Posicion, 88)
-            TramaOut = MontarTrama_EscrituraDispositivo_General(1, 9, mvarDatos, 930)
+            TramaOut = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONF_BASICA_NO_FINAL, mvarDatos, DIRECCION_MEMORIA_SERVER_MQTT_PASS)
             mvarListaTramasOUT.Add(ArrayCopy(TramaOut))
 
             ''Ruta MQTT (128 bytes en dos tramas, posicion 982)
@@ -1757,28 +1757,28 @@ _Err:
             ' 982 and the remaining 100 to 982 + 28 = 1010, the same split the reader uses.
             mvarLongitudRutaMQTT = 100
             Posicion = -1
-            ReDim mvarDatos(128 - mvarLongitudRutaMQTT - 1)
+            ReDim mvarDatos(LEN_IOT_SERVER_MQTT_RUTA - mvarLongitudRutaMQTT - 1)
             If Not IsNothing(mvarTexto) Then
-                For x As Integer = 0 To 128 - mvarLongitudRutaMQTT - 1
+                For x As Integer = 0 To LEN_IOT_SERVER_MQTT_RUTA - mvarLongitudRutaMQTT - 1
                     Posicion += 1
                     mvarDatos(Posicion) = mvarTexto(x)
                 Next
             End If
             Revision_Size_Trama(mvarDatos, Posicion, 89)
-            TramaOut = MontarTrama_EscrituraDispositivo_General(1, 9, mvarDatos, 982)
+            TramaOut = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONF_BASICA_NO_FINAL, mvarDatos, DIRECCION_MEMORIA_SERVER_MQTT_RUTA_TOPIC)
             mvarListaTramasOUT.Add(ArrayCopy(TramaOut))
 
             Posicion = -1
             ReDim mvarDatos(mvarLongitudRutaMQTT - 1)
             If Not IsNothing(mvarTexto) Then
                 ' Copies bytes 28 to 127 of the path into the second frame.
-                For x As Integer = 128 - mvarLongitudRutaMQTT To 127
+                For x As Integer = LEN_IOT_SERVER_MQTT_RUTA - mvarLongitudRutaMQTT To 127
                     Posicion += 1
                     mvarDatos(Posicion) = mvarTexto(x)
                 Next
             End If
             Revision_Size_Trama(mvarDatos, Posicion, 89)
-            TramaOut = MontarTrama_EscrituraDispositivo_General(1, 9, mvarDatos, 982 + (128 - mvarLongitudRutaMQTT))
+            TramaOut = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONF_BASICA_NO_FINAL, mvarDatos, DIRECCION_MEMORIA_SERVER_MQTT_RUTA_TOPIC + (LEN_IOT_SERVER_MQTT_RUTA - mvarLongitudRutaMQTT))
             mvarListaTramasOUT.Add(ArrayCopy(TramaOut))
 
             ''Modo IoT, tiempos, id MQTT y SSL (posicion 1130)
@@ -1814,7 +1814,7 @@ _Err:
             mvarDatos(Posicion) = CByte(IIf(fIOT.chkIotSSL.Checked, 1, 0))
             ' 20 bytes in total: mode, three timing codes, a 15-byte MQTT id and the SSL flag.
             Revision_Size_Trama(mvarDatos, Posicion, 90)
-            TramaOut = MontarTrama_EscrituraDispositivo_General(1, 9, mvarDatos, 1130)
+            TramaOut = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONF_BASICA_NO_FINAL, mvarDatos, DIRECCION_MEMORIA_IOT_ENABLE_DRX)
             mvarListaTramasOUT.Add(ArrayCopy(TramaOut))
 
             ''Radio (posicion 383)
@@ -1835,7 +1835,7 @@ _Err:
             Revision_Size_Trama(mvarDatos, Posicion, 28)
             ' Six bytes at position 383, written with subcommand 0: PIN 2, power index, network
             ' id, update rate, reset time.
-            TramaOut = MontarTrama_EscrituraDispositivo_General(1, 0, mvarDatos, 383)
+            TramaOut = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONFIGURACION_BASICA, mvarDatos, DIRECCION_MEMORIA_RADIO_PIN)
             mvarListaTramasOUT.Add(ArrayCopy(TramaOut))
 
             Return mvarListaTramasOUT
@@ -1953,73 +1953,73 @@ _Err:
             Dim TramaOut As Byte()
 
             If SubComando = SUBCOMANDO_LECTURA.ESTADO_PARTE_1 Then
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 0, 0, 87)
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, DIRECCION_MEMORIA_NOMBRE_BALIZA, 87)
                 mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
 
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 0, 179, 4)
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, DIRECCION_MEMORIA_GPS_DESVIO_HORARIO_HORAS, 4)
                 mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
 
                 ' Only five bytes of the note are requested here. That is enough for
                 ' Rellenar_Controles_CONFIGURACION to detect the all-255 "no note" marker. The
                 ' full 100-byte text is requested through NOTA_PRO.
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 0, 233, 5)
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, DIRECCION_MEMORIA_NOTA, 5)
                 mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 0, 1502, 5)
-                mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
-
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 15, 0, 0)
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, DIRECCION_MEMORIA_NS_DESTELLADOR_PERMANENTE, 5)
                 mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
 
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 13, 383, 6)
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.ESTADO_PARTE_1, 0, 0)
                 mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
 
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 23, 610, 9)
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONF_RADIO, DIRECCION_MEMORIA_RADIO_PIN, 6)
                 mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
 
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 23, 619, 48)
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONF_IOT, DIRECCION_MEMORIA_IOT_HARDWARE, 9)
                 mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
 
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 23, 687, 32)
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONF_IOT, DIRECCION_MEMORIA_IOT_APN_LARGO, LEN_IOT_APN)
                 mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
 
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 23, 739, 32)
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONF_IOT, DIRECCION_MEMORIA_IOT_USUARIO_APN, LEN_IOT_APN_USUARIO)
                 mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
 
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 23, 791, 1)
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONF_IOT, DIRECCION_MEMORIA_IOT_PASS_APN, LEN_IOT_APN_PASS)
                 mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
 
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 23, 792, 64)
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONF_IOT, DIRECCION_MEMORIA_AUTENTICACION, 1)
                 mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
 
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 23, 876, 34)
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONF_IOT, DIRECCION_MEMORIA_SERVER_MQTT_DIRECCION, LEN_IOT_SERVER_MQTT_DIRECCION)
                 mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
 
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 23, 930, 32)
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONF_IOT, DIRECCION_MEMORIA_SERVER_MQTT_PUERTO, 34)
+                mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
+
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONF_IOT, DIRECCION_MEMORIA_SERVER_MQTT_PASS, LEN_IOT_SERVER_MQTT_PASS)
                 mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
 
                 ' The 128-byte MQTT path is read in two parts: 28 bytes at 982 and 100 bytes at
                 ' 1010 (982 + 28 = 1010). The 982 reply must be handled before the 1010 reply,
                 ' because Rellenar_Controles_CONF_IOT replaces the text for the first and appends
                 ' for the second.
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 23, 982, 28)
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONF_IOT, DIRECCION_MEMORIA_SERVER_MQTT_RUTA_TOPIC, 28)
                 mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
 
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 23, 1010, 100)
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONF_IOT, 1010, 100)
                 mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
 
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 23, 1130, 20)
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONF_IOT, DIRECCION_MEMORIA_IOT_ENABLE_DRX, 20)
                 mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
 
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 11, 0, 0)
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.INFO_IRIDIUM, 0, 0)
                 mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
 
             ElseIf SubComando = SUBCOMANDO_LECTURA.NOTA_PRO Then
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 0, 233, 100)
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, DIRECCION_MEMORIA_NOTA, LONGITUD_MAX_NOTA)
                 mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
 
             ElseIf SubComando = SUBCOMANDO_LECTURA.TIPO_BATERIA Then
                 ''PARA LA lECTURA DE BATERIAS.
-                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 0, 65532, 1)
+                TramaOut = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, DIRECCION_MEMORIA_PERMANENTE_TIPO_BATERIA, 1)
                 mvarGrupoTramasSolicitudLectura.Add(ArrayCopy(TramaOut))
 
             Else

@@ -36,7 +36,7 @@ Partial Public Class frmConfiguracion
 
             HabilitarBotones(False)
 
-            If frmMain.EnviarConfiguracion_Baliza(6, "") Then
+            If frmMain.EnviarConfiguracion_Baliza(SUBCOMANDO_ESCRITURA.NOTA_PRO, "") Then
                 MsgBoxOni(mvarCadenaTraduccion(422), vbInformation, vbOKCancel, "", Nothing)
                 AvisoExistecia_NotaPro()
             End If
@@ -61,7 +61,7 @@ Partial Public Class frmConfiguracion
         Try
             ' The note is requested from the beacon only when one is known to exist.
             If mvarExisteNota Then
-                frmMain.SolicitarConfiguracion_Baliza(9, 2000, 2)
+                frmMain.SolicitarConfiguracion_Baliza(SUBCOMANDO_LECTURA.NOTA_PRO, 2000, 2)
             End If
 
             pnlConfNotaInterna.Visible = True
@@ -112,7 +112,7 @@ Partial Public Class frmConfiguracion
     End Sub
 
     Private Sub BtnConfLeerNota_Click_1(sender As Object, e As EventArgs) Handles btnConfLeerNota.Click
-        frmMain.SolicitarConfiguracion_Baliza(9, 2000, 2)
+        frmMain.SolicitarConfiguracion_Baliza(SUBCOMANDO_LECTURA.NOTA_PRO, 2000, 2)
     End Sub
 
     Private Sub txtGsmPass_TextChanged(sender As Object, e As EventArgs) Handles txtGsmPass.TextChanged

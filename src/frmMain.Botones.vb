@@ -70,7 +70,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub btnConfiguracion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConfiguracion.Click
         Try
-            mvarUltimoBotonPulsado = 0
+            mvarUltimoBotonPulsado = CTE_BOTON_CONFIGURACION
             ActivateButton(sender)
             OpenChildForm(Opciones_Controles.Configuracion)
         Catch ex As Exception
@@ -79,7 +79,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub btnCom4GIOT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCom4GIOT.Click
         Try
-            mvarUltimoBotonPulsado = 1
+            mvarUltimoBotonPulsado = CTE_BOTON_COM_4GIOT
             ActivateButton(sender)
             OpenChildForm(Opciones_Controles.Com_4GIOT)
         Catch ex As Exception
@@ -88,7 +88,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub btnComRadio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnComRadio.Click
         Try
-            mvarUltimoBotonPulsado = 2
+            mvarUltimoBotonPulsado = CTE_BOTON_COM_RADIO
             ActivateButton(sender)
             OpenChildForm(Opciones_Controles.Com_Radio)
         Catch ex As Exception
@@ -97,7 +97,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub btnRemotas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemotas.Click
         Try
-            mvarUltimoBotonPulsado = 3
+            mvarUltimoBotonPulsado = CTE_BOTON_REMOTAS
             ActivateButton(sender)
             OpenChildForm(Opciones_Controles.Remotas)
         Catch ex As Exception
@@ -113,20 +113,20 @@ Partial Public Class frmMain
         End If
     End Sub
     ''' <summary>
-    ''' Replays the click stored in mvarUltimoBotonPulsado. Values 3 (Remotas) and 4 do nothing
+    ''' Replays the click stored in mvarUltimoBotonPulsado. Remotas and Telemandos do nothing
     ''' here.
     ''' </summary>
     Private Sub VolverAlUltimo_FormularioSeleccionado()
         Try
             Select Case mvarUltimoBotonPulsado
-                Case 0
+                Case CTE_BOTON_CONFIGURACION
                     Call btnConfiguracion_Click(btnConfiguracion, Nothing)
-                Case 1
+                Case CTE_BOTON_COM_4GIOT
                     Call btnCom4GIOT_Click(btnCom4GIOT, Nothing)
-                Case 2
+                Case CTE_BOTON_COM_RADIO
                     Call btnComRadio_Click(btnComRadio, Nothing)
-                Case 3
-                Case 4
+                Case CTE_BOTON_REMOTAS
+                Case CTE_BOTON_TELEMANDOS
             End Select
         Catch ex As Exception
         End Try
@@ -187,7 +187,7 @@ Partial Public Class frmMain
             If Not RevisionPreviaDeDatos(True, CTE_TAB.TODOS) Then Exit Sub
             Dim SaveFileDialog1 As New SaveFileDialog
             Dim fileName As String = ""
-            If mvarTipoBaliza = 10 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_COORD Then
                 SaveFileDialog1.Filter = "coord Files (*.coord)|*.coord"
             Else
                 SaveFileDialog1.Filter = "all Files (*.*)|*.*"
@@ -261,8 +261,8 @@ Partial Public Class frmMain
         Try
             Dim openFileDialog1 As New OpenFileDialog()
             openFileDialog1.InitialDirectory = "c:\\"
-            ' Only beacon type 10 gets a filter. For the rest, the dialog opens without one.
-            If mvarTipoBaliza = 10 Then
+            ' Only the coordinator gets a filter. For the rest, the dialog opens without one.
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_COORD Then
                 openFileDialog1.Filter = "telsarex files (*.coord)|*.coord|All files (*.*)|*.*"
             End If
             openFileDialog1.FilterIndex = 1
@@ -368,7 +368,7 @@ Partial Public Class frmMain
             ' exception both restore them and call DesconectarCom.
             Call ActivarBaliza_Escritura(True)
             Call HabilitarBotones(False)
-            If EnviarConfiguracion_Baliza(0, "") Then
+            If EnviarConfiguracion_Baliza(SUBCOMANDO_ESCRITURA.CONFIGURACION_BASICA, "") Then
                 ' Adds 100 to whatever value the send left on the bar.
                 progBarMain.Value = progBarMain.Value + 100
                 MsgBoxOni(mvarCadenaTraduccion(422), MsgBoxStyle.Information, MsgBoxStyle.OkCancel, "", Nothing)

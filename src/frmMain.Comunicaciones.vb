@@ -157,7 +157,7 @@ Partial Public Class frmMain
             Cursor = Cursors.WaitCursor
 
 
-            If SolicitarConfiguracion_Baliza(2, 2000, 2) = True Then
+            If SolicitarConfiguracion_Baliza(SUBCOMANDO_LECTURA.ESTADO_EXTRAS, 2000, 2) = True Then
                 MsgBoxOni(mvarCadenaTraduccion(446), MsgBoxStyle.Information)
             End If
 
@@ -218,50 +218,50 @@ Partial Public Class frmMain
                 Select Case vTipoTrama
 
 
-                    Case 0 'CONFIGURACION
+                    Case COMANDO.LECTURA 'CONFIGURACION
 
                         Select Case vSubTipoTrama
 
                             Case 1
 
-                            Case 2
+                            Case SUBCOMANDO_LECTURA.ESTADO_EXTRAS
 
-                            Case 0
+                            Case SUBCOMANDO_LECTURA.CONFIGURACION
 
                                 ' Only the configuration subtype passes on the result of its
                                 ' filler. Every other handled or unknown subtype ends at Return
                                 ' True, whatever its filler did.
                                 Return Rellenar_Controles_CONFIGURACION(TramaIn)
 
-                            Case 15
+                            Case SUBCOMANDO_LECTURA.ESTADO_PARTE_1
 
                                 Rellenar_Controles_ESTADO_PARTE_1(TramaIn)
 
-                            Case 16
+                            Case SUBCOMANDO_LECTURA.ESTADO_PARTE_2
 
                                 Rellenar_Controles_ESTADO_PARTE_2(TramaIn)
 
-                            Case 4
+                            Case SUBCOMANDO_LECTURA.ALARMAS
 
                                 Rellenar_Controles_ALARMAS(TramaIn)
 
-                            Case 5
+                            Case SUBCOMANDO_LECTURA.POSICION_GPS
 
                                 Rellenar_Controles_GPS(TramaIn)
 
-                            Case 3
+                            Case SUBCOMANDO_LECTURA.PARAM_TEST
 
                                 Rellenar_Controles_TEST(TramaIn)
 
-                            Case 13
+                            Case SUBCOMANDO_LECTURA.CONF_RADIO
 
                                 Rellenar_Controles_CONF_RADIO(TramaIn)
 
-                            Case 14
+                            Case SUBCOMANDO_LECTURA.INFO_RADIO
 
                                 Rellenar_Controles_INFO_RADIO(TramaIn)
 
-                            Case 23
+                            Case SUBCOMANDO_LECTURA.CONF_IOT
                                 'SUBTIPO=0x17
 
                                 Rellenar_Controles_CONF_IOT(TramaIn)
@@ -269,7 +269,7 @@ Partial Public Class frmMain
                         End Select
 
 
-                    Case 1 'Gestion a Baliza
+                    Case COMANDO.ESCRITURA 'Gestion a Baliza
 
                         Select Case vSubTipoTrama
 
@@ -314,7 +314,7 @@ Partial Public Class frmMain
                         End Select
 
 
-                    Case 2
+                    Case COMANDO.TELEMADOS
 
 
                 End Select
@@ -845,7 +845,7 @@ Partial Public Class frmMain
 
         Else
 
-            ConexionBluetooth(3) 'Desconecto Dispositivos
+            ConexionBluetooth(BluetoothStatus.DesconectarTodo) 'Desconecto Dispositivos
 
         End If
 

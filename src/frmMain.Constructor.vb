@@ -107,9 +107,9 @@ Partial Public Class frmMain
 
             mvarEscalaDPI = GetEscala()
 
-            ' Fixed to 10 here. The check below accepts only 10, and any other value ends the
-            ' application.
-            mvarTipoBaliza = 10
+            ' Fixed to the coordinator here. The check below accepts only the coordinator, and any
+            ' other value ends the application.
+            mvarTipoBaliza = CTE_TIPO_BALIZA_COORD
 
             ' fichero de configuracion
             Establecer_Fichero_Configuracion()
@@ -131,7 +131,7 @@ Partial Public Class frmMain
             End If
 
             'parametros de baliza seleccionados... lo cargamos del fichero de settings
-            If mvarTipoBaliza = 10 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_COORD Then
                 Cargar_Parametros_Segun_TipoBaliza(False)
                 Cargar_Baliza_360()
             Else

@@ -451,9 +451,9 @@ Partial Public Class frmMain
             progBarMain.Value = 0
 
             Dim modoTest As Boolean = False
-            ' Only subcommands 6 and 7 enter PC mode. For the others modoTest stays False, and
+            ' Only the two rhythm reads enter PC mode. For the others modoTest stays False, and
             ' that False is what the Desactivar_Modo_PC calls receive.
-            If SubComando = 7 Or SubComando = 6 Then
+            If SubComando = SUBCOMANDO_LECTURA.RITMOS Or SubComando = SUBCOMANDO_LECTURA.RITMOS_PERSONALES Then
                 'ACTIVAR EL MODO PC SIEMPRE YA QUE LA APP NECESITARA INFORMACION DEL DISPOSTIVO
                 modoTest = frmTelemandos.Test_Activar_Modo_PC()
             End If
@@ -532,9 +532,9 @@ Partial Public Class frmMain
             Return True
 
         Catch ex As Exception
-            ' The catch path passes True for subcommands 6 and 7 whether or not PC mode was
+            ' The catch path passes True for the two rhythm reads whether or not PC mode was
             ' actually entered.
-            If SubComando = 7 Or SubComando = 6 Then
+            If SubComando = SUBCOMANDO_LECTURA.RITMOS Or SubComando = SUBCOMANDO_LECTURA.RITMOS_PERSONALES Then
                 frmTelemandos.Desactivar_Modo_PC(True)
             End If
 

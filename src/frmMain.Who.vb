@@ -44,12 +44,12 @@ Partial Public Class frmMain
                 Dim respuesta_sol As String = ""
                 ' Fallback for devices that do not answer WHO with "Ok". A reply containing
                 ' "DISPOSITIVO_" gets the same request sent once more.
-                trama_sol_write = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 15, 0, 0)
+                trama_sol_write = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.ESTADO_PARTE_1, 0, 0)
                 comando_det.Add(ArrayCopy(trama_sol_write))
                 Dim recepcionBytes_det As Byte() = EnviarTrama_EsperarRespuesta(comando_det(0), respuesta_sol, 2000, 2)
                 If InStr(respuesta_sol, "DISPOSITIVO_") > 0 Then
                     comando_det.Clear()
-                    trama_sol_write = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 15, 0, 0)
+                    trama_sol_write = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.ESTADO_PARTE_1, 0, 0)
                     comando_det.Add(ArrayCopy(trama_sol_write))
                     recepcionBytes_det = EnviarTrama_EsperarRespuesta(comando_det(0), respuesta_sol, 2000, 2)
                 End If
@@ -85,7 +85,7 @@ Partial Public Class frmMain
                         mvarVersionFirmware = VersionFirmware
 
                         '2.6 se añade la validación de que el tipo de dispositivo de la trama WHO sea COORD. Esto solo se hace cuándo el tipo seleccionado es BCR
-                        If mvarTipoBaliza = 10 And TipoComId <> "COORD" Then
+                        If mvarTipoBaliza = CTE_TIPO_BALIZA_COORD And TipoComId <> "COORD" Then
                             mvarTipoDispositivoSegunTramaWho = TipoComId
                             FirmwareOK = False
                         End If
@@ -142,7 +142,7 @@ Partial Public Class frmMain
         Try
             If Not IsNumeric(mvarFirmwareBaliza) Then Exit Sub
 
-            If mvarTipoBaliza = 10 Then 'COORDINADORES
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_COORD Then 'COORDINADORES
                 ' Major and minor are compared as whole numbers, so "2.10" is above 2.9.
                 ' "0.00" always hides and unchecks SSL.
                 Dim VersionFw As String() = Split(mvarFirmwareBaliza & ".0", ".")
