@@ -236,7 +236,6 @@ Module ModComun
             Dim Comando As Control
 
             '*** Actualizar en esta parte los formularios, tabs y controles sobre los se quiere detectar cuando se interactúa con alguno de los controles para los que se ha anotado cambio de configuración
-            Tabs = {frmIn.Name.Substring(3)}
             If frmIn.Name = fRadio.Name Then
                 Tabs = {"Radio"}
             ElseIf frmIn.Name = fIOT.Name Then
@@ -312,9 +311,6 @@ Module ModComun
             ' Climbs the parents up to the owning Form. A control not placed on a form ends with
             ' Nothing and the exception is swallowed. Forms not listed below are never flagged.
             Do Until TypeOf (objParent) Is Form
-                If TypeOf (objParent) Is TabPageAdv Then
-                    Dim NombreTab As String = objParent.Name
-                End If
                 objParent = objParent.Parent
             Loop
 
@@ -494,7 +490,6 @@ Module ModComun
 #Region "Conversión"
     Public Function FloatToBytes(ValorIn As Single) As Byte()
         Try
-            Dim vectorOut(3) As Byte
             Return BitConverter.GetBytes(ValorIn)
         Catch ex As Exception
             Return Nothing
@@ -517,8 +512,7 @@ Module ModComun
             Array.Copy(vectorIn, posIni, vectorEntrada, 0, numBytes)
             ' Non-ASCII bytes decode as "?". NUL bytes are removed wherever they appear, not only
             ' at the end.
-            Dim Return_str_aux = System.Text.Encoding.ASCII.GetString(vectorEntrada)
-            Return Return_str_aux.Replace(Chr(0), "")
+            Return System.Text.Encoding.ASCII.GetString(vectorEntrada).Replace(Chr(0), "")
 
         Catch ex As Exception
             Return Nothing
@@ -626,7 +620,7 @@ Module ModComun
             Dim Return_str_aux As String = ""
 
             Try
-                unafecha = New Date(CInt(vectorEntrada(0) + 2000), CInt(vectorEntrada(1)), CInt(vectorEntrada(2)), CInt(vectorEntrada(3)), CInt(vectorEntrada(4)), CInt(vectorEntrada(5)))
+                unafecha = New Date(vectorEntrada(0) + 2000, vectorEntrada(1), vectorEntrada(2), vectorEntrada(3), vectorEntrada(4), vectorEntrada(5))
                 Return_str_aux = FormatDateTime(unafecha, DateFormat.ShortDate)
                 Return_str_aux = Return_str_aux + "    " + Format(unafecha, "HH:mm:ss")
             Catch ex As Exception
@@ -659,13 +653,10 @@ Module ModComun
     End Function
 
     Public Function Uint32ToBytes(ValorIn As UInt32) As Byte()
-        Dim Vector() As Byte
         Try
-            ReDim Preserve Vector(3)
             ' BitConverter uses the machine's byte order, little-endian on x86 and x64 Windows.
             ' This matches the order BytesToUint32 reads.
-            Vector = BitConverter.GetBytes(ValorIn)
-            Return Vector
+            Return BitConverter.GetBytes(ValorIn)
         Catch ex As Exception
             Return Nothing
         End Try

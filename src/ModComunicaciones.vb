@@ -817,7 +817,7 @@ NoRespuestaNiError_Comunicaciones_ComOcupado:
                 If posInicio = 1 Then
 
                     'Determinamos la longitud de la posible trama recibida, filtrando el CHK, REV, CTRL, OPT
-                    newLength = CInt(tramaRespuesta(4))
+                    newLength = tramaRespuesta(4)
                     If newLength <= tramaRespuesta.Length Then
 
                         'Creamos una trama es como si la hubieramos recibido de una sola vez, en totalidad
@@ -1089,7 +1089,7 @@ NoRespuestaNiError_Comunicaciones_ComOcupado:
     Function Comprobacion_Otros_Dispositivos() As String
         Try
             'Revisamos si provenimos de una tc24232323
-            If mvarTipoBaliza = CInt(eTipoBaliza.TC25_Laird) And mvarTipoDispositivoSegunTramaWho <> "COORD" Then
+            If mvarTipoBaliza = eTipoBaliza.TC25_Laird And mvarTipoDispositivoSegunTramaWho <> "COORD" Then
                 Comprobacion_Otros_Dispositivos = "OTRO_DISPOSITIVO"
                 Exit Function
             End If
@@ -1129,7 +1129,6 @@ NoRespuestaNiError_Comunicaciones_ComOcupado:
             ' the generic sequence below runs.
             If mvarTipoDispositivoSegunTramaWho <> "" Then
                 ConectarCom()
-                ReDim tramaR(7)
                 Select Case mvarTipoDispositivoSegunTramaWho
                     Case "B360"
                         Console.WriteLine("B360" & vbCrLf)
@@ -1182,7 +1181,6 @@ LabelNoNanobtNiB360:
 
             'Probamos con 9600 BR, modo MF12
             ConectarCom(9600)
-            ReDim tramaR(7)
 
             tramaR = {77, 70, 0, 0, 1, 0, 0, 254}
             listMF12.Add(ArrayCopy(tramaR))
@@ -1205,7 +1203,7 @@ LabelNoNanobtNiB360:
             ' B360 is probed here only for MF20 units and MF20 only for GPRS units. MF07 and MF08
             ' are always tried last. These later probes reopen at the default baud rate and leave
             ' the port open when they return a result.
-            If mvarTipoBaliza = CInt(eTipoBaliza.MF20) Then
+            If mvarTipoBaliza = eTipoBaliza.MF20 Then
                 ConectarCom()
                 Console.WriteLine("B360" & vbCrLf)
                 Dim tramaEnvio() As Byte = {64, 51, 54, 48, 13, 0, 0, 0, 0, 0, 1, 96, 194}
@@ -1219,7 +1217,7 @@ LabelNoNanobtNiB360:
                 Exit Function
             End If
 
-            If mvarTipoBaliza = CInt(eTipoBaliza.GPRS) Then
+            If mvarTipoBaliza = eTipoBaliza.GPRS Then
                 If Not frmMain.comActivo.IsOpen Then
                     ConectarCom()
                 End If

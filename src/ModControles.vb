@@ -43,12 +43,7 @@ Module ModControles
     ''' </summary>
     Public Sub RecopilarDatosForm_FILE(ByVal TipoIn As String, ByRef TextoOut As String)
         Try
-            Dim mvarResultado As Boolean = True
-            Dim mensaje = vbNewLine & "==> " & TipoIn & " <=="
-
             'Tomamos todos los controles del formulario para ir rellenando el fichero
-            Dim ctrlActual As Control
-            Dim mensajeIntermedio As String
             RecopiarDatosContenedorFILE(TipoIn, TextoOut)
 
         Catch ex As Exception
@@ -1133,7 +1128,6 @@ _Err:
                     End If
                     ctrlFecha.Value = New Date(Now.Year, CInt(Valor_Control.Substring(2, 2)), CInt(Valor_Control.Substring(0, 2)))
 
-                    Dim mvarResultado As String = ""
                     estadoIntermedioVALOR_CONTROL = ctrlFecha.Value.Value.Day.ToString.PadLeft(2, "0") & ctrlFecha.Value.Value.Month.ToString.PadLeft(2, "0")
                     If mvarPermitirCambioDeColorControles AndAlso Not estadoIntermedio = estadoIntermedioVALOR_CONTROL Then
                         ctrlFecha.Style.ForeColor = Color.Red
@@ -1163,7 +1157,6 @@ _Err:
     ''' </summary>
     Public Function Rellenar_Controles(ByVal CadenaDatos As String, Optional ByVal TipoIn As String = "") As Boolean
         Try
-            Dim mvarNombreFormulario As String
             Dim estadoIntermedio As String = ""
             Dim estadoIntermedioVALOR_CONTROL As String = ""
 
@@ -1181,12 +1174,10 @@ _Err:
 
             Dim ctrlActual As Control = Nothing
 
-            Dim mensajeIntermedio As String = ""
             For x = 0 To separados.Length - 1
                 Try
 
                     ''Separamos el CONTROL del valor del mismo.....
-                    Dim linea_Temp_RestoTrama As String = ""
 
                     'creamos el primer elemento de la secuencia Base=>Campo
                     linea_temp_spli = Split(separados(x), "}#{")
@@ -1334,7 +1325,6 @@ _Err:
                                 estadoIntermedioVALOR_CONTROL = ctrlFecha.Value.Value.Day.ToString.PadLeft(2, "0") & ctrlFecha.Value.Value.Month.ToString.PadLeft(2, "0")
 
                             End If
-                            Dim mvarResultado As String = ""
                             If mvarPermitirCambioDeColorControles AndAlso Not estadoIntermedio = estadoIntermedioVALOR_CONTROL Then
                                 ctrlFecha.Style.ForeColor = Color.Red
                             Else
@@ -1347,7 +1337,7 @@ _Err:
                             If TipoIn = "Estado" Then
                                 ' Status values are always drawn in grey 112, 112, 112, whether
                                 ' they changed or not.
-                                ctrlActual.ForeColor = Color.FromArgb(CInt((&H70 / 255) * 255), CInt((&H70 / 255) * 255), CInt((&H70 / 255) * 255))
+                                ctrlActual.ForeColor = Color.FromArgb(&H70, &H70, &H70)
 
                             Else
 
@@ -2352,7 +2342,7 @@ _Err:
 
             fRadio.nudRadioTiempoReset.Value = 0
 
-            fRadio.txtRadioPIN.Text = CStr(1)
+            fRadio.txtRadioPIN.Text = "1"
 
             ''PROPIEDADES
             fConfiguracion.txtInfoNombre.Text = ""
@@ -2507,7 +2497,6 @@ _Err:
             For Each tmpItem As String In ArrListado
                 ctrlName = tmpItem
                 lstCtrls = GetListaControles(tmpItem)
-                x = 0
                 For x = 0 To lstCtrls.Count - 1
                     Try
                         If Not lstCtrlGeneral.ContainsKey(lstCtrls.Keys(x)) Then

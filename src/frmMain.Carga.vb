@@ -522,7 +522,7 @@ Partial Public Class frmMain : Inherits Form
                 Try
 
                     ' If setting the combo text fails, the language is still saved and loaded.
-                    cmbIdiomas.Text() = idiomaSeleccionado
+                    cmbIdiomas.Text = idiomaSeleccionado
                 Catch ex As Exception
                 End Try
 
@@ -576,17 +576,17 @@ Partial Public Class frmMain : Inherits Form
             For Each ct As Object In pnlMenu.Controls
                 If TypeOf ct Is SfButton Then
 
-                    ct.Style.Border() = Nothing
-                    ct.Style.HoverBorder() = Nothing
+                    ct.Style.Border = Nothing
+                    ct.Style.HoverBorder = Nothing
 
-                    ct.Style.FocusedBorder() = Nothing
+                    ct.Style.FocusedBorder = Nothing
 
-                    ct.Style.PressedBorder() = Nothing
+                    ct.Style.PressedBorder = Nothing
                 End If
             Next
 
             ' The background panel ends at the top of btnCom4GIOT.
-            pnlFondoBotonesMain.Height() = btnCom4GIOT.Top
+            pnlFondoBotonesMain.Height = btnCom4GIOT.Top
 
         Catch ex As Exception
         End Try
@@ -605,17 +605,17 @@ Partial Public Class frmMain : Inherits Form
         If senderBtn IsNot Nothing Then
             DisableButton()
 
-            senderBtn.BackColor() = COLOR_AZUL_TELSAREX
-            senderBtn.ForeColor() = Color.White
+            senderBtn.BackColor = COLOR_AZUL_TELSAREX
+            senderBtn.ForeColor = Color.White
 
-            senderBtn.Style.HoverBackColor() = COLOR_AZUL_TELSAREX
-            senderBtn.Style.HoverForeColor() = Color.White
+            senderBtn.Style.HoverBackColor = COLOR_AZUL_TELSAREX
+            senderBtn.Style.HoverForeColor = Color.White
 
-            senderBtn.Style.PressedBackColor() = COLOR_AZUL_TELSAREX
-            senderBtn.Style.PressedForeColor() = Color.White
+            senderBtn.Style.PressedBackColor = COLOR_AZUL_TELSAREX
+            senderBtn.Style.PressedForeColor = Color.White
 
-            senderBtn.Style.FocusedBackColor() = COLOR_AZUL_TELSAREX
-            senderBtn.Style.FocusedForeColor() = Color.White
+            senderBtn.Style.FocusedBackColor = COLOR_AZUL_TELSAREX
+            senderBtn.Style.FocusedForeColor = Color.White
 
             currentBtn = senderBtn
         End If
@@ -625,17 +625,17 @@ Partial Public Class frmMain : Inherits Form
     Private Sub DisableButton()
 
         If currentBtn IsNot Nothing Then
-            currentBtn.BackColor() = Color.White
-            currentBtn.ForeColor() = COLOR_AZUL_TELSAREX
+            currentBtn.BackColor = Color.White
+            currentBtn.ForeColor = COLOR_AZUL_TELSAREX
 
-            currentBtn.Style.HoverBackColor() = Color.White
-            currentBtn.Style.HoverForeColor() = COLOR_AZUL_TELSAREX
+            currentBtn.Style.HoverBackColor = Color.White
+            currentBtn.Style.HoverForeColor = COLOR_AZUL_TELSAREX
 
-            currentBtn.Style.PressedBackColor() = Color.White
-            currentBtn.Style.PressedForeColor() = COLOR_AZUL_TELSAREX
+            currentBtn.Style.PressedBackColor = Color.White
+            currentBtn.Style.PressedForeColor = COLOR_AZUL_TELSAREX
 
-            currentBtn.Style.FocusedBackColor() = Color.White
-            currentBtn.Style.FocusedForeColor() = COLOR_AZUL_TELSAREX
+            currentBtn.Style.FocusedBackColor = Color.White
+            currentBtn.Style.FocusedForeColor = COLOR_AZUL_TELSAREX
 
         End If
 

@@ -451,13 +451,9 @@ Partial Public Class frmMain
 
                 Dim MiForm As Boolean = False
 
-                For Each CtrForms In My.Application.OpenForms
+                For Each CtrForms As Form In My.Application.OpenForms
 
-                    Dim FormTmp As Form
-
-                    FormTmp = CType(CtrForms, Form)
-
-                    If FormTmp.Name = "frmConsola" Then
+                    If CtrForms.Name = "frmConsola" Then
                         MiForm = True
                     End If
 
@@ -820,13 +816,9 @@ Partial Public Class frmMain
         'Quiero asegurarme de que la consola no esta abierta
         Dim vConsolaAbierta As Boolean = False
 
-        For Each CtrForms In My.Application.OpenForms
+        For Each CtrForms As Form In My.Application.OpenForms
 
-            Dim FormTmp As Form
-
-            FormTmp = CType(CtrForms, Form)
-
-            If FormTmp.Name = "frmConsola" Then vConsolaAbierta = True
+            If CtrForms.Name = "frmConsola" Then vConsolaAbierta = True
 
         Next
 

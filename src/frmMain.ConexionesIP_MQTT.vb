@@ -381,7 +381,6 @@ Partial Public Class frmMain
     Private Sub MQTT_DataReceived(sender As Object, e As MqttMsgPublishEventArgs)
         Try
             Dim topic As String = e.Topic
-            Dim strMessage As String = System.Text.Encoding.UTF8.GetString(e.Message)
             Dim bytesmessage() As Byte = e.Message
             If topic = mvarMQTT_Topic_Subscribe Then
                 If mvarDatosRecibidosCOM Is Nothing Then ReDim mvarDatosRecibidosCOM(-1)

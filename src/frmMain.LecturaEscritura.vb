@@ -361,7 +361,6 @@ Partial Public Class frmMain
             'REALMENTE LO QUE ESTAMOS HACIENDO ES REVISAR QUE LA CONEXION FUNCIONE.
             ModComun.HabilitarBotones(False)
 
-            Dim mensajeIn As String = mvarCadenaTraduccion(313) & ": " & vbNewLine & vbNewLine
             progBarMain.ForeColor = COLOR_AZUL_TELSAREX
 
             'INICIALIZAR CONTROLES de Baliza antes de su lectura

@@ -83,10 +83,6 @@ Namespace Syncfusion.Windows.Forms.Tools
         Inherits System.Windows.Forms.NumericUpDown
     End Class
 
-    Public Class TabPageAdv
-        Inherits System.Windows.Forms.TabPage
-    End Class
-
     Public Class ContextMenuStripExThemeStyle
         Public Property BackColor As Color
     End Class
