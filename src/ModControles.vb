@@ -330,7 +330,7 @@ Module ModControles
                 ' arrive unsigned in the next byte. The text built here must match a
                 ' cmbGpsZonasHorarias item exactly, in the "(UTC -03:30)" form that
                 ' MontarTramaEscrituraDispositivo_BASICA slices apart again.
-                Dim HorasGMT As Integer = CStr(datos(posicion) - 12)
+                Dim HorasGMT As Integer = datos(posicion) - 12
                 Dim MinutosGMT As Integer = (datos(posicion + 1))
 
                 If HorasGMT < 0 Then
@@ -1898,14 +1898,14 @@ _Err:
             TramaOut(6) = CByte(SubComando)
 
 
-            Dim AddressNCalidadN As Byte() = Uint32ToBytes(CUInt(PosIni))
+            Dim PosIniBytes As Byte() = Uint32ToBytes(CUInt(PosIni))
             ' Byte 7 must carry the most significant of the three position bytes, because every
             ' reader rebuilds the position as b7 * 65536 + b8 * 256 + b9. Position 1130 goes out
             ' as 0, 4, 106 (4 * 256 + 106 = 1130). Positions above 16777215 do not fit in three
             ' bytes.
-            TramaOut(7) = AddressNCalidadN(2)
-            TramaOut(8) = AddressNCalidadN(1)
-            TramaOut(9) = AddressNCalidadN(0)
+            TramaOut(7) = PosIniBytes(2)
+            TramaOut(8) = PosIniBytes(1)
+            TramaOut(9) = PosIniBytes(0)
             ' The data length is the total minus the fixed 13 bytes. It therefore equals
             ' datosIn.Length, or 0 when datosIn is Nothing.
             TramaOut(10) = CByte(Longitud - 13)
@@ -2076,10 +2076,10 @@ _Err:
             TramaOut(5) = CByte(Comando) ''Comando
             TramaOut(6) = CByte(Subcomando)  'SUBCOMANDO
 
-            Dim PosIniYLongitud As Byte() = Uint32ToBytes(CUInt(PosIni))
-            TramaOut(7) = PosIniYLongitud(2)
-            TramaOut(8) = PosIniYLongitud(1)
-            TramaOut(9) = PosIniYLongitud(0)
+            Dim PosIniBytes As Byte() = Uint32ToBytes(CUInt(PosIni))
+            TramaOut(7) = PosIniBytes(2)
+            TramaOut(8) = PosIniBytes(1)
+            TramaOut(9) = PosIniBytes(0)
             ' The requested reply size is a single byte, so at most 255. The largest request in
             ' MontarGrupoTramas_LecturaDispositivo is 100.
             TramaOut(10) = CByte(Longitud) 'Longitud de la respuesta

@@ -252,9 +252,9 @@ Partial Public Class frmMain
     ''' Returns every descendant control, recursively. Each child's own descendants come before the
     ''' direct children. For a panel P holding button B, GetAll(form) yields B, then P.
     ''' </summary>
-    Function [GetAll](control As Control) As IEnumerable(Of Control)
+    Function GetAll(control As Control) As IEnumerable(Of Control)
         Dim controls = control.Controls.Cast(Of Control)
-        Return controls.SelectMany(Function(ctrl) [GetAll](ctrl)).Concat(controls)
+        Return controls.SelectMany(Function(ctrl) GetAll(ctrl)).Concat(controls)
     End Function
 
     Private Sub BtnAbrirFichero_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnLeerFichero.Click
